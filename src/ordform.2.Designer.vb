@@ -1,0 +1,52 @@
+Partial Class ordform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SpareOnInvCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents lettHeadBut As System.Windows.Forms.Button
+    Friend WithEvents okBut As System.Windows.Forms.Button
+    Friend WithEvents PrintSetBut As System.Windows.Forms.Button
+    Friend WithEvents loadLastBut As System.Windows.Forms.Button
+    Friend WithEvents DelLastInvbut As System.Windows.Forms.Button
+    Friend WithEvents loadLastBut1 As System.Windows.Forms.Button
+    Friend WithEvents PrintSetBut1 As System.Windows.Forms.Button
+    Friend WithEvents okBut1 As System.Windows.Forms.Button
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents topdatePanel As System.Windows.Forms.Panel
+    Friend WithEvents bookDnBut As System.Windows.Forms.Button
+    Friend WithEvents BookUpbut As System.Windows.Forms.Button
+    Friend WithEvents BookLabel As System.Windows.Forms.Label
+    Friend WithEvents loadedLabel As System.Windows.Forms.Label
+    Friend WithEvents SoundCk As System.Windows.Forms.CheckBox
+    Friend WithEvents defaultTaxBox As System.Windows.Forms.TextBox
+    Friend WithEvents copyBut As System.Windows.Forms.Button
+    Friend WithEvents PreBox As System.Windows.Forms.TextBox
+    Friend WithEvents lastinvbut As System.Windows.Forms.Button
+    Friend WithEvents TotalsPanel As System.Windows.Forms.Panel
+    Friend WithEvents TotalsTopLabel As System.Windows.Forms.Label
+    Friend WithEvents Label133 As System.Windows.Forms.Label
+    Friend WithEvents Label132 As System.Windows.Forms.Label
+    Friend WithEvents Label131 As System.Windows.Forms.Label
+    Friend WithEvents Label130 As System.Windows.Forms.Label
+    Friend WithEvents Label129 As System.Windows.Forms.Label
+    Friend WithEvents Label128 As System.Windows.Forms.Label
+    Friend WithEvents Label127 As System.Windows.Forms.Label
+    Friend WithEvents TotCostLabel As System.Windows.Forms.Label
+    Friend WithEvents TotMarkExLabel As System.Windows.Forms.Label
+    Friend WithEvents ExTaxTotLabel As System.Windows.Forms.Label
+    Friend WithEvents InvTotLabel As System.Windows.Forms.Label
+    Friend WithEvents PartPaidLabel As System.Windows.Forms.Label
+    Friend WithEvents TaxTotLabel As System.Windows.Forms.Label
+    Friend WithEvents OStandingLabel As System.Windows.Forms.Label
+    Friend WithEvents salesCk As System.Windows.Forms.CheckBox
+    Friend WithEvents salesCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents UserLabel As System.Windows.Forms.Label
+    Friend WithEvents monBox As System.Windows.Forms.TextBox
+    Friend WithEvents PreToTotBox As System.Windows.Forms.TextBox
+    Friend WithEvents jobLabel As System.Windows.Forms.Label
+    Friend WithEvents FromNumBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents yLabel As System.Windows.Forms.Label
+    Friend WithEvents YearBox As System.Windows.Forms.TextBox
+    Friend WithEvents mLabel As System.Windows.Forms.Label
+End Class
