@@ -256,7 +256,7 @@ RubFont:
         Else
             prnt = New Drawing.Printing.PrinterSettings
             If prnt.DefaultPageSettings.PaperSize.Kind <> Drawing.Printing.PaperKind.A4 Then
-                MsgBox("Printer Paper Size is set to " & prnt.DefaultPageSettings.PaperSize.Kind.ToString & " and should be set to A4 size for Bizz Wizz." & System.Chr(13) & _
+                MsgBox("Printer Paper Size is set to " & prnt.DefaultPageSettings.PaperSize.Kind.ToString & " and should be set to A4 size for Bizz Wizz." & Chr(13) & _
                     " It is recommended that you fix this setting in the Windows Printer Settings before you continue.", MsgBoxStyle.SystemModal, "Paper Size set incorrectly")
                 'Be sure to tell the user
             End If
@@ -319,7 +319,7 @@ RubFont:
         End If
 
         If Doc.DefaultPageSettings.PaperSize.Kind <> PaperKind Then
-            If MsgBox("Default Printer Paper Size is set to " & Doc.DefaultPageSettings.PaperSize.Kind.ToString & System.Chr(13) & "Do you wish to Temporarily Set it to A4?", MsgBoxStyle.SystemModal Or MsgBoxStyle.YesNo, "Paper Size set incorrectly") = MsgBoxResult.Yes Then
+            If MsgBox("Default Printer Paper Size is set to " & Doc.DefaultPageSettings.PaperSize.Kind.ToString & Chr(13) & "Do you wish to Temporarily Set it to A4?", MsgBoxStyle.SystemModal Or MsgBoxStyle.YesNo, "Paper Size set incorrectly") = MsgBoxResult.Yes Then
                 'Be sure to tell the user
                 Dim tidx As Integer = -1
                 sizeCount = Doc.PrinterSettings.PaperSizes.Count

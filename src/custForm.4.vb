@@ -288,7 +288,7 @@ Repeat:
             ' stored supplier number. A longer entry keeps only its last five characters. The
             ' number is tested before the name, and the first entry in list order that matches
             ' wins.
-            If Right("00000" & keysfind, 5) = custtemparay0(I).custnum0 Then
+            If Microsoft.VisualBasic.Right("00000" & keysfind, 5) = custtemparay0(I).custnum0 Then
                 custlistnum = I
                 repeat = 0
                 Exit For

@@ -266,7 +266,7 @@ Chk9:
         Timer1.Enabled = False
         custlistindex = custlist.FocusedItem.Index
         If custlist.FocusedItem.Selected = False Then
-            MsgBox("The Last Supplier Clicked was not Highlighted with Focus." & Chr$(13) &
+            MsgBox("The Last Supplier Clicked was not Highlighted with Focus." & Chr(13) &
                    "Please Click and Highlight the Last Supplier Even if it looks ok.", MsgBoxStyle.Critical, "Order list ") : Exit Sub
         End If
         If custlist.SelectedIndices.Count > 1 Then
@@ -283,7 +283,7 @@ Chk9:
         If custrecnum = 1 Then
             custrec0 = custaray0(1)
         Else
-            loadone$("SNamedata.bw1", 0, custrecnum, 10, custln)
+            loadone("SNamedata.bw1", 0, custrecnum, 10, custln)
         End If
 
         ' Types 1 and 4 open the new order panel, type 2 writes this supplier into the order
@@ -292,20 +292,20 @@ Chk9:
             jobbox.Select()
             'NOTE!!  Text from other cust name will not show in this phone look up unless you change the index to look first!!!!!!  
             If Val(custrec0.LINK0) > 1 Then
-                loadone$("SNamedata.bw1", 0, Val(custrec0.LINK0), 9, custln)
+                loadone("SNamedata.bw1", 0, Val(custrec0.LINK0), 9, custln)
                 ' A link to a deleted, unnamed or blank record stops the selection before the
                 ' order panel opens.
                 If UCase(Trim$(CHECKcust0.name0)) = "* DELETED *" Or UCase(Trim$(CHECKcust0.name0)) = "* NO NAME *" Or Trim$(CHECKcust0.name0) = "" Then
                     MsgBox("The Supplier you have linked to is not a valid Supplier", MsgBoxStyle.Critical, "SUPPLIER LINK") : Exit Sub
                 Else
-                    MsgBox("THIS ACCOUNT IS LINKED TO : " & Trim$(custrec0.LINK0) & Chr$(13) &
-                           Trim$(CHECKcust0.name0) & " " & Trim$(CHECKcust0.first0) & Chr$(13) &
-                           Trim$(CHECKcust0.contact0) & Chr$(13) &
-                           Trim$(CHECKcust0.add0) & Chr$(13) &
+                    MsgBox("THIS ACCOUNT IS LINKED TO : " & Trim$(custrec0.LINK0) & Chr(13) &
+                           Trim$(CHECKcust0.name0) & " " & Trim$(CHECKcust0.first0) & Chr(13) &
+                           Trim$(CHECKcust0.contact0) & Chr(13) &
+                           Trim$(CHECKcust0.add0) & Chr(13) &
                            Trim$(CHECKcust0.city0) & " " & Trim$(CHECKcust0.post0), MsgBoxStyle.Information, "NOW LINKED")
                 End If
             End If
-            loadone$("SNameMemo.bw1", 0, custrecnum, 11, 256)
+            loadone("SNameMemo.bw1", 0, custrecnum, 11, 256)
             ' The memo is shown only when it starts with "*".
             If Mid$(memo0.TextMemo0, 1, 1) = "*" Then
                 MsgBox(memo0.TextMemo0, , "Suppliers Memo")
@@ -348,7 +348,7 @@ Chk9:
             ' The creation date question only comes up when the order moves to a different
             ' account.
             If Val(IvTopRec0.Actnum0) <> custrecnum Then
-                Dim doit As Boolean = MsgBox(" Do You wish to set the Creation Date to todays date?" & Chr$(13), vbYesNo + vbDefaultButton2 + vbQuestion, "Change Creation Date") = vbYes
+                Dim doit As Boolean = MsgBox(" Do You wish to set the Creation Date to todays date?" & Chr(13), vbYesNo + vbDefaultButton2 + vbQuestion, "Change Creation Date") = vbYes
                 If doit = True Then IvTopRec0.crdate0 = dateyear0 & datemonth0 & dateday0
             End If
             IvTopRec0.Actnum0 = custrecnum.ToString
@@ -382,10 +382,10 @@ Chk9:
 
             ' The record is reloaded before stamping, and the save writes it back with the last
             ' order number and date. For example, Pre "A" and InvNumber 123 give "A123".
-            loadone$("SNamedata.bw1", 0, custrecnum, 10, custln)
+            loadone("SNamedata.bw1", 0, custrecnum, 10, custln)
             custrec0.lastinv0 = Pre & InvNumber.ToString
             custrec0.lastdate0 = dateday0 & "-" & datemonth0 & "-" & dateyear0
-            saveone$("SNamedata.bw1", 0, custrecnum, 10, custln)
+            saveone("SNamedata.bw1", 0, custrecnum, 10, custln)
             ordTopForm.Show()
             Me.Hide()
         ElseIf custlisttype = 3 Then
@@ -411,7 +411,7 @@ Chk9:
         custrecnum = Val(custtemparay0(custlistnum).custnum0)
         If custrecnum = 0 Then custrecnum = 1 : Beep() : Exit Sub
 
-        loadone$("SNamedata.bw1", 0, custrecnum, 10, custln)
+        loadone("SNamedata.bw1", 0, custrecnum, 10, custln)
 
         listreturn = 2
         listForm.Show()
@@ -447,7 +447,7 @@ Chk9:
 
         custlistindex = custlist.FocusedItem.Index
         If custlist.FocusedItem.Selected = False Then
-            MsgBox("The Last Supplier Clicked was not Highlighted with Focus." & Chr$(13) &
+            MsgBox("The Last Supplier Clicked was not Highlighted with Focus." & Chr(13) &
                    "Please Click and Highlight the Last Supplier Even if it looks ok.", MsgBoxStyle.Critical, "Order list ")
             Exit Sub
         End If
@@ -462,7 +462,7 @@ Chk9:
         ' Unlike Select and List, a zero account number falls back to record 1 and the email goes
         ' ahead.
         If custrecnum = 0 Then custrecnum = 1
-        loadone$("SNamedata.bw1", 0, custrecnum, 10, custln)
+        loadone("SNamedata.bw1", 0, custrecnum, 10, custln)
         EmailCust()
         custlist.Focus()
 

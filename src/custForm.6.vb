@@ -114,7 +114,7 @@ Partial Public Class custForm
         IvTopRec0.IYear0 = dateyear0
         IvTopRec0.taxnum0 = STaxBox.Text
         ' add in the calander date
-        IvTopRec0.crdate0 = Year(DatePicker.Value) & Format(Month(DatePicker.Value), "00") & Format(Day(DatePicker.Value), "00")
+        IvTopRec0.crdate0 = Year(DatePicker.Value) & Format(Month(DatePicker.Value), "00") & Format(Microsoft.VisualBasic.Day(DatePicker.Value), "00")
         ' Hour and minute are not zero-padded, so 9:05 is stored as "9:5".
         IvTopRec0.time0 = Hour(Now).ToString & ":" & Minute(Now).ToString
         IvTopRec0.invTotal0 = "0"

@@ -1,0 +1,3 @@
+Public Class PasswordForm
+
+End Class

@@ -1,0 +1,3 @@
+Public Class catsuppform
+
+End Class

@@ -1,0 +1,3 @@
+Public Class ordTopForm
+
+End Class
