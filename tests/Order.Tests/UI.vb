@@ -36,10 +36,10 @@ Friend Module UI
         Application.Run()
     End Sub
 
-    ''' <summary>The program's default form instances (My.Forms).</summary>
+    ''' <summary>The program's default form instances (My.Forms) of the UI thread: they are per thread.</summary>
     Public ReadOnly Property Forms As Order.My.MyProject.MyForms
         Get
-            Return Order.My.MyProject.Forms
+            Return Run(Function() Order.My.MyProject.Forms)
         End Get
     End Property
 
