@@ -176,7 +176,8 @@ Public Class ordTopForm
     ''' </summary>
     Sub partlookup(ByVal L As Integer)
         Dim X As Integer
-        If Trim(CompSetup0.PartFileName0) = "" Or Trim(ivlist0(L).partnum0) = "" Then Exit Sub
+        ' A new setup file holds no stock file name, only nulls.
+        If Trim(CompSetup0.PartFileName0) = "" OrElse Asc(CompSetup0.PartFileName0) = 0 Or Trim(ivlist0(L).partnum0) = "" Then Exit Sub
         LOADpartFile(Trim(CompSetup0.PartFileName0) & ".Pbf", partarayENDI, partln)
         For X = 1 To partarayENDI
             If UCase(Trim(part0(X).partnum0)) = UCase(Trim(ivlist0(L).partnum0)) Then
