@@ -227,4 +227,23 @@ Public Class OrderScreenTests
         Assert.Equal("BOLT10", Cell(0, 1))
         Assert.Equal("19.05", Trim(Run(Function() ordModule.IvTopRec0.invTotal0)))
     End Sub
+
+    <Fact>
+    Public Sub TotalsTakeTheDefaultTaxCountABlankQtyAsOneAndRoundToFiveCents()
+        NewOrderWithTwoLines()
+        ' The two Setup ticks and the default tax rate, saved as the Setup panel saves them.
+        Run(Sub()
+                Forms.ordform.AutoTaxRateCk.Checked = True
+                Forms.ordform.FiveCentCk.Checked = True
+                Forms.ordform.defaultTaxBox.Text = "10"
+                Forms.ordform.savesetups()
+                Forms.ordTopForm.lineGrid.Rows(2).Cells(2).Value = "Freight pallet"
+                Forms.ordTopForm.lineGrid.Rows(2).Cells(3).Value = "0.33"
+            End Sub)
+        Assert.Equal("10", Cell(2, 4))
+        ' 19.05 + 0.33 + 0.033 = 19.413, tax 1.55 + 0.033.
+        Assert.Equal("1.58", Trim(Run(Function() ordModule.IvTopRec0.invtaxtot0)))
+        Assert.Equal("19.40", Trim(Run(Function() ordModule.IvTopRec0.invTotal0)))
+        Assert.Equal("3", Trim(Run(Function() ordModule.IvTopRec0.PageLen0)))
+    End Sub
 End Class
