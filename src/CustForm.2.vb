@@ -98,6 +98,7 @@ Partial Public Class custForm
 		CodeLabel.Text = Trim(AllSetup0.OrdCodeName0)
 		spareLabel.Text = Trim(AllSetup0.OrdSpareName0)
 		
+		salesCombo.Items.Clear()
 		For I = 1 To 50
 			salesCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
 		Next 
@@ -224,7 +225,7 @@ Partial Public Class custForm
 		If WindowState = System.Windows.Forms.FormWindowState.Maximized Then
 			WindowState = System.Windows.Forms.FormWindowState.Normal
 			Me.Height = 718
-			Me.Width = 2020
+			Me.Width = 1020
 			custlist.Focus()
 		Else
 			' The window grows to 718 by 1020 only when both its height and width are below those

@@ -422,7 +422,7 @@ L1:
                 MsgBox("Address is not valid please check for Spaces in text.", MsgBoxStyle.Critical)
                 Exit Sub
             End If
-            If Mid(Rub, 1, 7) <> "http://" Then Rub = "http://" + Rub
+            If Mid(Rub, 1, 7) <> "http://" And Mid(Rub, 1, 8) <> "https://" Then Rub = "http://" + Rub
         End If
 
         DocArrayEndi = DocArrayEndi + 1

@@ -482,9 +482,10 @@ Partial Public Class listForm
         If InvNumber = 0 Then MsgBox("Order max size is set to " & AllSetup0.OrdPerBook0 & Chr(13) & "And Order book " & Pre & " is Full!" & Chr(13) & "Please change Book Prefix first.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly) : Exit Sub
 
         ' These header fields are overwritten after the source order is loaded, so the copy is
-        ' saved as a new "Q" order dated today with its e-mail and print flags cleared. crdate
-        ' joins year, month and day in that order.
-        IvTopRec0.Page2recnum0 = "0" : IvTopRec0.Stat0 = "Q" : IvTopRec0.IPre0 = Pre : IvTopRec0.IDay0 = dateday0 : IvTopRec0.IMonth0 = datemonth0
+        ' saved as a new order (P becomes N, C becomes R) dated today with its e-mail and print
+        ' flags cleared. crdate joins year, month and day in that order.
+        If IvTopRec0.Stat0 = "P" Then IvTopRec0.Stat0 = "N" Else If IvTopRec0.Stat0 = "C" Then IvTopRec0.Stat0 = "R"
+        IvTopRec0.Page2recnum0 = "0" : IvTopRec0.IPre0 = Pre : IvTopRec0.IDay0 = dateday0 : IvTopRec0.IMonth0 = datemonth0
         IvTopRec0.IYear0 = dateyear0 : IvTopRec0.crdate0 = dateyear0 & datemonth0 & dateday0 : IvTopRec0.sentEmail0 = "0" : IvTopRec0.printStat0 = "0"
         saveOrder(Pre, InvNumber)
         newinvtag = 1

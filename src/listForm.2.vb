@@ -36,6 +36,7 @@ Partial Public Class listForm
         If Not Me.Visible Then Exit Sub
 
         'fill sales names
+        salesCombo.Items.Clear()
         For I = 1 To 50
             ' Reads User0 entries 1 to 50, so entry 0 is never listed. Each item is "number -
             ' name", e.g. userNum0 7 gives "7 - " followed by the name.

@@ -106,8 +106,8 @@ Partial Public Class ordform
         ' PIN dialog is up do not reach this block again.
         If loadtest = 0 Then
             loadtest = 1
-            ' A blank or zero PIN means no prompt.
-            If Val(Trim(pinSetup0.pinInvoice0)) <> 0 Then
+            ' A blank or zero order PIN (pinOrder0, field 7) means no prompt.
+            If Val(Trim(pinSetup0.pinOrder0)) <> 0 Then
                 PasswordForm.Label2.Text = "Bizz Wizz Order's Pin"
                 password = 7
                 PasswordForm.ShowDialog()

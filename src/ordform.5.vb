@@ -378,6 +378,7 @@ Partial Public Class ordform
         SpareOpt.Text = "&2 Find in " & AllSetup0.OrdSpareName0
         CodeOpt.Text = "&3 Find in " & AllSetup0.OrdCodeName0
 
+        salesCombo.Items.Clear()
         For I = 1 To 50
             salesCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
         Next

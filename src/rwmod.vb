@@ -996,6 +996,7 @@ skipconvert:
             recordkey = Val(Mid(LineArayLine, 11, 5))
             If bot2 = 1 And recordkey > 0 Then
                 IOStreambot2.Seek(Ivbot2Ln * (recordkey - 1), IO.SeekOrigin.Begin)
+                ReaderBot2.DiscardBufferedData()
                 ReaderBot2.ReadBlock(RecLinebot2, 0, Ivbot2Ln)
                 findthisnow = New String(RecLinebot2)
                 If InStr(UCase(findthisnow), findtext) > 0 Then
