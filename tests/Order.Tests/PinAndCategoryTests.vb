@@ -62,7 +62,6 @@ Public Class PinAndCategoryTests
         Click(Run(Function() Forms.ordform.setupBut))
         Assert.True(Run(Function() Forms.ordform.setupPanel.Visible))
 
-        Run(Sub() ordModule.IvArayEndi = 0) ' an empty list, as at a fresh start
         Click(Run(Function() Forms.ordform.listallbut))
         Pump()
         Seen.Clear()

@@ -110,6 +110,7 @@ Friend Module UI
                 Order.Printing.PUP("Tri", "30", 1)
                 ordModule.tagCompany = 0
                 ordModule.loadtest = 0
+                ordModule.IvArayEndi = 0
             End Sub)
         Answer = Nothing
         Seen.Clear()
