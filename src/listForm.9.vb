@@ -14,7 +14,7 @@ Partial Public Class listForm
 
     Sub exportToEmail()
 
-        Dim ExportDir As String = CurDir() & "\"
+        Dim ExportDir As String = CurDir()
 
         Dim documentext As String = " "
         OrderStatus(documentext)
