@@ -309,7 +309,7 @@ RubFont:
                 'Make sure the selected printer is set as default
                 With dlg.PrinterSettings
                     Dim Printer As String = .PrinterName
-                    SetDefaultPrinter(Printer)
+                    Winspool.SetDefaultPrinter(Printer)
                     .PrinterName = Printer
                 End With
             Else
