@@ -195,10 +195,10 @@ printagain:
             ' the printer path.
             t = New Printing.PrintGraphicsWrapper(x)
             x.LicenseKey = "YOUR-LICENSE-KEY"
-            If I = 1 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.DOC
+            If I = 1 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
             If I = 2 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HTML
-            If I = 3 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.JPEG
-            If I = 4 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
+            If I = 3 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.DOC
+            If I = 4 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.JPEG
             If I = 5 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.XLS
             x.SilentMode = False
             x.ShowPropertiesDialog = True

@@ -156,11 +156,11 @@ Partial Public Class listForm
             pgraph = New PrintGraphicsWrapper(gr)
 
             gr.LicenseKey = "YOUR-LICENSE-KEY"
-            If I = 1 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Doc
-            If I = 2 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
-            If I = 3 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Excel
-            If I = 4 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Text
-            If I = 5 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HTML
+            If I = 1 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
+            If I = 2 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HTML
+            If I = 3 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Doc
+            If I = 4 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.JPEG
+            If I = 5 Then gr.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Excel
             gr.SilentMode = False
             gr.ShowPropertiesDialog = True
             ' Kill raises an error when no files match. This handler stays active for the rest of

@@ -658,10 +658,10 @@ searchagain:
             Dim RareGraphicsExport As New RareFind.DigitalDocumentCreation.Graphics
             Dim g As New Printing.PrintGraphicsWrapper(RareGraphicsExport)
             RareGraphicsExport.LicenseKey = "YOUR-LICENSE-KEY"
-            If I = 1 Then RareGraphicsExport.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Word
+            If I = 1 Then RareGraphicsExport.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
             If I = 2 Then RareGraphicsExport.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HTML
-            If I = 3 Then RareGraphicsExport.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Image
-            If I = 4 Then RareGraphicsExport.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
+            If I = 3 Then RareGraphicsExport.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Word
+            If I = 4 Then RareGraphicsExport.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Image
             If I = 5 Then RareGraphicsExport.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Excel
 
             RareGraphicsExport.SilentMode = False

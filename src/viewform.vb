@@ -46,11 +46,11 @@ Public Class viewform
         Dim RareXCEL As New Graphics
         Dim wrapper As New PrintGraphicsWrapper(RareXCEL)
         RareXCEL.LicenseKey = "YOUR-LICENSE-KEY"
-        If I = 1 Then RareXCEL.SelectedFormat = DocumentFormats.DOC '(word)
+        If I = 1 Then RareXCEL.SelectedFormat = DocumentFormats.PDF
         If I = 2 Then RareXCEL.SelectedFormat = DocumentFormats.HTML
-        If I = 3 Then RareXCEL.SelectedFormat = DocumentFormats.IMAGEFORMAT
-        If I = 4 Then RareXCEL.SelectedFormat = DocumentFormats.XLS
-        If I = 5 Then RareXCEL.SelectedFormat = DocumentFormats.PDF
+        If I = 3 Then RareXCEL.SelectedFormat = DocumentFormats.DOC '(word)
+        If I = 4 Then RareXCEL.SelectedFormat = DocumentFormats.IMAGEFORMAT
+        If I = 5 Then RareXCEL.SelectedFormat = DocumentFormats.XLS
         RareXCEL.SilentMode = False
         RareXCEL.ShowPropertiesDialog = True
         ' Errors are skipped from here to the end of the handler, so a Kill that matches no files
