@@ -247,11 +247,12 @@ Namespace RareFind.DigitalDocumentCreation
             Keep(New Item With {.Kind = 4, .Picture = New Bitmap(image), .X = x, .Y = y, .W = width, .H = height})
         End Sub
 
-        ' The text of a page as printed lines (same y), each line's strings in x order.
+        ' The text of a page as printed lines (same y), each line's strings in x order. Blank
+        ' strings (spaces, or the nulls of a never-filled record field) print nothing.
         Private Function Lines(ByVal pg As List(Of Item)) As List(Of String())
-            Return pg.Where(Function(i) i.Kind = 0 AndAlso i.Text.Trim() <> "") _
-                .GroupBy(Function(i) CInt(Math.Round(i.Y))).OrderBy(Function(g) g.Key) _
-                .Select(Function(g) g.OrderBy(Function(i) i.X).Select(Function(i) i.Text.Trim()).ToArray()).ToList()
+            Return pg.Where(Function(i) i.Kind = 0).Select(Function(i) New With {i.X, i.Y, .Text = i.Text.Replace(ChrW(0), "").Trim()}) _
+                .Where(Function(i) i.Text <> "").GroupBy(Function(i) CInt(Math.Round(i.Y))).OrderBy(Function(g) g.Key) _
+                .Select(Function(g) g.OrderBy(Function(i) i.X).Select(Function(i) i.Text).ToArray()).ToList()
         End Function
 
         Private Shared Function ColorOf(ByVal b As Brush) As Color
@@ -401,7 +402,7 @@ Namespace RareFind.DigitalDocumentCreation
 
         Public Function ResolveTypeface(ByVal familyName As String, ByVal bold As Boolean, ByVal italic As Boolean) As PdfSharp.Fonts.FontResolverInfo Implements PdfSharp.Fonts.IFontResolver.ResolveTypeface
             Dim f = LCase(familyName)
-            Dim face = "DejaVuSans"
+            Dim face = "DejaVuSansCondensed"
             Dim slant = "Oblique"
             If f.Contains("mono") Or f.Contains("courier") Then
                 face = "DejaVuSansMono"
