@@ -122,4 +122,46 @@ Public Class OutsideLibrariesTests
                          End Function)
         Assert.Equal({"Stock.Pbf", "tools.pbf"}, listed)
     End Sub
+
+    Private Function Shell(ByVal command As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("bash", "-c """ & command & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Shell = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+    End Function
+
+    Private Function Descendants(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(Descendants(k)))
+    End Function
+
+    <Fact>
+    Public Sub PrinterSetupMakesTheChosenPrinterTheDefault()
+        Dim before = Shell("lpstat -d").Split(" "c).Last().Trim()
+        ' A second printer like the machine's PDF one, so what is printed meanwhile lands there too.
+        Shell("lpadmin -p OrderTestPrinter -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E")
+        Try
+            NewDataFolder()
+            StartProgram()
+            AddData("Acme Widgets")
+            Press(Function() Forms.ordform.addbut)
+            Run(Sub() Forms.custForm.custlist.Items(0).Focused = True)
+            Dim panels = 0
+            Answer = Function(f)
+                         If f.Text = "PRINTOUT TYPE" Then Return DialogResult.No
+                         If f Is Forms.utilform Then
+                             panels += 1
+                             CType(If(panels = 1, Forms.utilform.Printtobut, Forms.utilform.PExitbut), Button).PerformClick()
+                         End If
+                         If f.Text = "Print" Then
+                             Descendants(f).OfType(Of ComboBox).Single().SelectedItem = "OrderTestPrinter"
+                             Descendants(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                             Return Nothing
+                         End If
+                         Return DialogResult.OK
+                     End Function
+            Press(Function() Forms.custForm.printBut)
+            Assert.Contains("OrderTestPrinter", Shell("lpstat -d"))
+        Finally
+            Shell("lpoptions -d " & before & " >/dev/null; lpadmin -x OrderTestPrinter")
+        End Try
+    End Sub
 End Class
