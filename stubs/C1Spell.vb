@@ -85,8 +85,8 @@ Namespace C1.Win.C1Spell
         ' The dialog for one word: Change gives the word in the box, Ignore the word itself,
         ' closing the window Nothing (stop checking).
         Private Function AskWord(ByVal word As String) As String
-            Using f As New Form With {.Text = If(DialogProp.Title = "", "Spelling", DialogProp.Title), .FormBorderStyle = FormBorderStyle.FixedDialog,
-                                      .ClientSize = New Size(300, 190), .MinimizeBox = False, .MaximizeBox = False, .StartPosition = FormStartPosition.CenterParent}
+            Using f As New Form With {.Text = If(DialogProp.Title = "", "Spelling", DialogProp.Title), .FormBorderStyle = FormBorderStyle.FixedSingle,
+                                      .ClientSize = New Size(300, 190), .MinimizeBox = False, .MaximizeBox = False, .StartPosition = FormStartPosition.CenterScreen}
                 If DialogProp.Font IsNot Nothing Then f.Font = DialogProp.Font
                 Dim suggestions As New ListBox With {.Location = New Point(8, 56), .Size = New Size(190, 124)}
                 suggestions.Items.AddRange(Words().Suggest(word).Take(10).ToArray())
