@@ -123,9 +123,9 @@ Public Class OutsideLibrariesTests
         Assert.Equal({"Stock.Pbf", "tools.pbf"}, listed)
     End Sub
 
-    Private Function Shell(ByVal command As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("bash", "-c """ & command & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Shell = p.StandardOutput.ReadToEnd()
+    Private Function Command(ByVal line As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("bash", "-c """ & line & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Command = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
     End Function
 
@@ -135,9 +135,9 @@ Public Class OutsideLibrariesTests
 
     <Fact>
     Public Sub PrinterSetupMakesTheChosenPrinterTheDefault()
-        Dim before = Shell("lpstat -d").Split(" "c).Last().Trim()
+        Dim before = Command("lpstat -d").Split(" "c).Last().Trim()
         ' A second printer like the machine's PDF one, so what is printed meanwhile lands there too.
-        Shell("lpadmin -p OrderTestPrinter -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E")
+        Command("lpadmin -p OrderTestPrinter -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E")
         Try
             NewDataFolder()
             StartProgram()
@@ -159,9 +159,9 @@ Public Class OutsideLibrariesTests
                          Return DialogResult.OK
                      End Function
             Press(Function() Forms.custForm.printBut)
-            Assert.Contains("OrderTestPrinter", Shell("lpstat -d"))
+            Assert.Contains("OrderTestPrinter", Command("lpstat -d"))
         Finally
-            Shell("lpoptions -d " & before & " >/dev/null; lpadmin -x OrderTestPrinter")
+            Command("lpoptions -d " & before & " >/dev/null; lpadmin -x OrderTestPrinter")
         End Try
     End Sub
 End Class
