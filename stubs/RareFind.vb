@@ -1,5 +1,6 @@
 ' Stand-in for the RareFind DigitalDocumentCreation export component, which can't be had here.
 ' Written from the calls the order program makes: only the members it uses.
+' EndDoc writes the kept pages: PDF with PDFsharp, XLS with NPOI, DOC as RTF, HTML, JPEG with GDI+.
 Imports System.ComponentModel
 
 Namespace RareFind.DigitalDocumentCreation
