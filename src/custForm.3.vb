@@ -258,6 +258,7 @@ printagain:
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        If Not sender.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72) ' Mono's printer page counts points, the layout 1/100 inch
         If doctype = 1 Then Printcust(e)
 
         If doctype = 2 Then printlist(e)

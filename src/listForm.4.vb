@@ -252,6 +252,7 @@ Partial Public Class listForm
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        If Not sender.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72) ' Mono's printer page counts points, the layout 1/100 inch
         ' For order documents with a numeric fax value above 0, the fax number is put on the
         ' clipboard on every printed page.
         If doctype < 4 And Val(IvTopRec0.fax0) > 0 Then

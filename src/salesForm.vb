@@ -742,6 +742,7 @@ searchagain:
     ' print main list
     '
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        If Not sender.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72) ' Mono's printer page counts points, the layout 1/100 inch
 
         On Error Resume Next
         If doctype = 4 Then printlist(e)

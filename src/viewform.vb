@@ -22,6 +22,7 @@ Public Class viewform
         PrinterSetup(PrintPreviewControl1.Document, False, False, PaperKind.A4, 1)
     End Sub
     Private Sub totalreport_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles totalreport.PrintPage
+        If Not sender.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72) ' Mono's printer page counts points, the layout 1/100 inch
         If viewtype = 0 Then listForm.PrintSTDformData(e)
         If viewtype = 1 Then listForm.PrintcutformData(e)
         If viewtype = 2 Then listForm.PrintsmallformData(e)
