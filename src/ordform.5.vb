@@ -438,7 +438,7 @@ Partial Public Class ordform
         'Update Setups in orders MAIN in case changed
 
         'computer number, setup is same for all 
-        saveone("ordSetup.fil", SetFileNum, SetSize, 7, compsetupln)
+        saveone("OrdSetup.fil", SetFileNum, SetSize, 7, compsetupln)
         ' Kill raises an error when no file matches the pattern; this lets exit continue.
         On Error Resume Next
         If emailCleantag = 1 Then

@@ -69,9 +69,9 @@ Partial Public Class ordform
 		Pre = Mid(Rub, 1, 1)
 		InvNumber = Val(Mid(Rub, 2, Len(Rub) - 1))
 		H = 0
-		ordFI = New System.IO.FileInfo(NetPath & Pre & "ordtop.iv4")
+		ordFI = New System.IO.FileInfo(NetPath & Pre & "OrdTop.iv4")
 		If ordFI.Exists Then
-			loadone(Pre & "ordtop.iv4", H, 1, 0, IvTopLn)
+			loadone(Pre & "OrdTop.iv4", H, 1, 0, IvTopLn)
 		End If 
 		' If the prefix book is missing or too short, the whole entry is retried as a plain number
 		' in the previous book. For example, "125" gives Val 125 in the book that was open before,
@@ -80,7 +80,7 @@ Partial Public Class ordform
 			If Val(Rub) > 0 Then
 				Pre = Fpre
 				InvNumber = Val(Rub)
-				loadone(Pre & "ordtop.iv4", H, 1, 0, IvTopLn)
+				loadone(Pre & "OrdTop.iv4", H, 1, 0, IvTopLn)
 				If H = 0 Then
 					Pre = Fpre
 					InvNumber = FinvNumber
