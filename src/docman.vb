@@ -296,7 +296,7 @@ L1:
                 Rub = Microsoft.VisualBasic.Right(Rub, Rub.Length - I)
             End If
         Else
-            Rub = newfile.Substring(newfile.LastIndexOf("\") + 1)
+            Rub = newfile.Substring(newfile.LastIndexOfAny("\/".ToCharArray) + 1)
         End If
         If newfile.Length <> 0 And OpenFileDialog1.CheckFileExists Then
             If NetPath = "" Then
@@ -487,7 +487,7 @@ L1:
             J = MsgBox("Do you wish to delete this Document?" & vbCr & Docman0(DocArayNum).docname0 & vbCr & vbCr & "YES to delete Document and the link." & vbCr & vbCr & "NO to delete Link only.", MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel)
         End If
         If J = 2 Then Exit Sub
-        If J = 6 Then Microsoft.VisualBasic.FileSystem.Kill(Docman0(DocArayNum).docname0)
+        If J = 6 Then Microsoft.VisualBasic.FileSystem.Kill(Trim(Docman0(DocArayNum).docname0))
 
         ' Blanking the fields frees the slot while keeping its record number. Savenewdoc reuses
         ' the first slot with a blank index.
@@ -614,7 +614,7 @@ L0:
                     Rub = Microsoft.VisualBasic.Right(Rub, Rub.Length - I)
                 End If
             Else
-                Rub = newfile.Substring(newfile.LastIndexOf("\") + 1)
+                Rub = newfile.Substring(newfile.LastIndexOfAny("\/".ToCharArray) + 1)
             End If
             If newfile.Length <> 0 Then
 

@@ -29,6 +29,8 @@ Friend Module Jobs
     Public Sub AddSupplier(ByVal name As String, ByVal city As String, Optional ByVal memo As String = "")
         Answer = Function(f)
                      If f Is Forms.custInputForm Then
+                         ' its VisibleChanged lets timers run before it fills the boxes
+                         If Forms.custInputForm.topLabel.Text = "" Then Return Nothing
                          f.Tag = "answered"
                          Forms.custInputForm.namebox.Text = name
                          Forms.custInputForm.citybox1.Text = city
@@ -40,6 +42,7 @@ Friend Module Jobs
                      End If
                      Return DialogResult.OK
                  End Function
+        Run(Sub() Forms.custInputForm.topLabel.Text = "")
         Press(Function() Forms.custForm.addbut)
     End Sub
 
