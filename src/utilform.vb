@@ -25,7 +25,7 @@ Partial Public Class utilform
         Else
             showCk.Checked = False
         End If
-        Me.SetTopLevel(True)
+        If Visible Then Me.SetTopLevel(True)
         If inputPanel.Visible Then
             ' Selecting all lets new typing replace the previous value.
             TextBox.SelectAll()

@@ -125,8 +125,22 @@ Public Class MainWindowTests
     <Fact>
     Public Sub LoadOldOrderByBookAndNumber()
         TwoBooks()
-        AnswerInput("B1")
+        ' typed on the keyboard and Enter, as a user does
+        Answer = Function(f)
+                     If f IsNot Forms.utilform Then Return DialogResult.OK
+                     f.Tag = "answered"
+                     Process.Start("sh", "-c ""sleep 0.5; xdotool type --delay 50 B1; xdotool key Return""")
+                     Return Nothing
+                 End Function
+        ' should the dialog stay open after Enter, end it so the test fails rather than hangs
+        Dim stuck = False
+        Threading.Tasks.Task.Delay(8000).ContinueWith(Sub(x) Run(Sub()
+                                                                    stuck = Forms.utilform.Tag Is "answered"
+                                                                    If stuck Then Forms.utilform.DialogResult = DialogResult.Cancel
+                                                                End Sub))
         Press(Function() Forms.ordform.loadoldBut)
+        Run(Sub() Forms.utilform.Tag = Nothing)
+        Assert.False(stuck)
         Assert.True(Run(Function() Forms.ordTopForm.Visible))
         Assert.Equal("B1 Zeta Pipes", Pre & InvNumber & " " & Trim(IvTopRec0.name0))
         BackToMain()
