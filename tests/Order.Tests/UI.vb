@@ -98,6 +98,11 @@ Friend Module UI
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                     f.Dispose()
                 Next
+                ' Hidden default instances too: setting one to Nothing disposes it.
+                Dim all = Order.My.MyProject.Forms
+                For Each prop In all.GetType().GetProperties().Where(Function(x) GetType(Form).IsAssignableFrom(x.PropertyType))
+                    prop.SetValue(all, Nothing)
+                Next
             End Sub)
         Dim dir = Path.Combine(Path.GetTempPath(), "ordtest-" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(dir)
