@@ -8,6 +8,8 @@ Partial Public Class utilform
         ' Hiding resets the optional buttons, so a caller that wants the condensed, view or bin
         ' buttons must make them visible again before each showing.
         If Visible = False Then
+            ' Mono ends ShowDialog on Hide, but enables the other forms again only for a dialog result.
+            If Modal And DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
             condPrintbut.Visible = False
             viewbut.Visible = False
             binBut.Visible = False

@@ -11,6 +11,8 @@ Public Class viewform
 
     Private Sub viewform_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         ' Also fires on Hide, so state is reset and the document reattached only when shown.
+        ' Mono ends ShowDialog on Hide, but enables the other forms again only for a dialog result.
+        If Visible = False And Modal And DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
         If Visible = False Then Exit Sub
         PrintPreviewControl1.InvalidatePreview()
         alinex = 20
@@ -122,6 +124,8 @@ Public Class viewform
         Cursor = Cursors.Default
     End Sub
     Private Sub PrintReportBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles printreportbut.Click
+        ' Mono's preview control leaves its preview controller on the document: print to the printer.
+        PrintPreviewControl1.Document.PrintController = New StandardPrintController
         alinex = Val(CompSetup0.LEFTaline0) * 3.78
         aliney = Val(CompSetup0.TOPaline0) * 3.78
         ' Document types 4 to 9 print once whatever copys holds. Other types print copys times,
