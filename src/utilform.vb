@@ -27,7 +27,7 @@ Partial Public Class utilform
         Else
             showCk.Checked = False
         End If
-        ' Only when shown: under Mono, SetTopLevel(True) shows a hidden form again, and Hide would not end ShowDialog.
+        ' Under Mono, SetTopLevel(True) shows a hidden form again, so Hide would not end ShowDialog.
         If Visible Then Me.SetTopLevel(True)
         If inputPanel.Visible Then
             ' Selecting all lets new typing replace the previous value.
