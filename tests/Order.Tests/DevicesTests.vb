@@ -129,20 +129,49 @@ Public Class DevicesTests
         Click(Run(Function() Forms.custForm.printBut))
         Assert.Contains(Seen, Function(s) s.StartsWith("PRINTOUT TYPE"))
         Assert.Equal(1, utilShows)
-        Dim pdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        Dim text = ""
-        For i = 1 To 60
-            For Each pdf In Directory.GetFiles(pdfs, "*.pdf").Where(Function(p) File.GetLastWriteTime(p) >= started)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim t = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                If t.Contains(UCase(name)) Then text = t
-            Next
-            If text <> "" Then Exit For
-            Pump(500)
-        Next
+        Dim text = PrintedSince(started, UCase(name))
         Assert.Contains(UCase(name), text)
         Assert.Contains("Supplier No:", text)
+    End Sub
+
+    ''' <summary>The text of a PDF the PDF printer wrote since a time that holds a text, waiting up to 30 s.</summary>
+    Private Function PrintedSince(ByVal started As DateTime, ByVal holding As String) As String
+        Dim pdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        For i = 1 To 60
+            For Each pdf In Directory.GetFiles(pdfs, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= started)
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim text = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+                If text.Contains(holding) Then Return text
+            Next
+            Pump(500)
+        Next
+        Return ""
+    End Function
+
+    <Fact>
+    Public Sub TotalsPreviewPrintsToThePdfPrinterAndGivesTheMainWindowBack()
+        NewDataFolder()
+        Dim started = DateTime.Now.AddSeconds(-1)
+        StartProgram()
+        Dim views = 0
+        Answer = Function(f)
+                     If TypeOf f Is utilform Then Return ClickOnce(f, Function(u) u.viewbut)
+                     ' The preview, once shown and free of its paper question; printing lets the timer run again.
+                     If TypeOf f Is viewform AndAlso f.Enabled AndAlso views = 0 Then
+                         views += 1
+                         Dim v = CType(f, viewform)
+                         v.PrintPreviewControl1.Refresh()
+                         v.printreportbut.PerformClick()
+                         v.texitbut.PerformClick()
+                     End If
+                     If f.Text = "Paper Size set incorrectly" Then Return DialogResult.No
+                     Return Nothing
+                 End Function
+        Click(Run(Function() Forms.ordform.printBut))
+        Assert.Equal(1, utilShows)
+        Assert.True(Run(Function() Forms.ordform.Enabled))
+        Assert.Contains("From Order No.", PrintedSince(started, "From Order No."))
     End Sub
 
     <Fact>
