@@ -25,7 +25,8 @@ Partial Public Class utilform
         Else
             showCk.Checked = False
         End If
-        Me.SetTopLevel(True)
+        ' Only when shown: under Mono, SetTopLevel(True) shows a hidden form again, and Hide would not end ShowDialog.
+        If Visible Then Me.SetTopLevel(True)
         If inputPanel.Visible Then
             ' Selecting all lets new typing replace the previous value.
             TextBox.SelectAll()
