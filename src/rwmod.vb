@@ -547,7 +547,7 @@ skippricechange:
             End If
         End If
         ' Written back to the same record it was read from.
-        FilePut(1, tempname0, Val(invLinedata0.recordNum0))
+        FilePut(1, tempname0, CLng(Val(invLinedata0.recordNum0)))
         FileClose(1)
         Exit Sub
 
