@@ -309,7 +309,8 @@ RubFont:
                 'Make sure the selected printer is set as default
                 With dlg.PrinterSettings
                     Dim Printer As String = .PrinterName
-                    SetDefaultPrinter(Printer)
+                    ' Mono has no winspool.drv: there the default printer stays the one CUPS names.
+                    Try : SetDefaultPrinter(Printer) : Catch ex As DllNotFoundException : End Try
                     .PrinterName = Printer
                 End With
             Else

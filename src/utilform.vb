@@ -12,6 +12,8 @@ Partial Public Class utilform
             viewbut.Visible = False
             binBut.Visible = False
             binViewBut.Visible = False
+            ' Mono re-enables the forms a dialog disabled only when it closes, not when it hides.
+            If Modal Then Close()
         End If
         ' The checkboxes are reloaded from CompSetup0 on every show and hide. Any value other than
         ' "1" leaves the box clear.

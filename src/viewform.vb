@@ -11,6 +11,8 @@ Public Class viewform
 
     Private Sub viewform_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         ' Also fires on Hide, so state is reset and the document reattached only when shown.
+        ' Mono re-enables the forms a dialog disabled only when it closes, not when it hides.
+        If Not Visible And Modal Then Close()
         If Visible = False Then Exit Sub
         PrintPreviewControl1.InvalidatePreview()
         alinex = 20
@@ -122,6 +124,8 @@ Public Class viewform
         Cursor = Cursors.Default
     End Sub
     Private Sub PrintReportBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles printreportbut.Click
+        ' Mono's preview leaves its own print controller on the document; printing needs a printer's.
+        PrintPreviewControl1.Document.PrintController = New StandardPrintController
         alinex = Val(CompSetup0.LEFTaline0) * 3.78
         aliney = Val(CompSetup0.TOPaline0) * 3.78
         ' Document types 4 to 9 print once whatever copys holds. Other types print copys times,
