@@ -77,6 +77,8 @@ Partial Public Class custForm
 		' This also runs when the form is hidden, so the list is only rebuilt when it is being
 		' shown.
 		If Me.Visible = False Then
+			' Mono re-enables the forms a dialog disabled only when it closes, not when it hides.
+			If Modal Then Close()
 			Exit Sub
 		End If
 		loadone("SNamedata.bw1", H, 0, 0, custln)
