@@ -77,6 +77,8 @@ Partial Public Class custForm
 		' This also runs when the form is hidden, so the list is only rebuilt when it is being
 		' shown.
 		If Me.Visible = False Then
+			' Mono ends ShowDialog on Hide, but enables the other forms again only for a dialog result.
+			If Modal And DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
 			Exit Sub
 		End If
 		loadone("SNamedata.bw1", H, 0, 0, custln)
