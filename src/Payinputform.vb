@@ -14,6 +14,8 @@ Public Class Payinputform
     ''' Hiding the form skips all of it.
     ''' </summary>
     Private Sub inputform_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+        ' Mono ends ShowDialog on Hide, but enables the other forms again only for a dialog result.
+        If Not Visible And Modal And DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
         If Me.Visible = False Then Exit Sub
         oldAmount = 0
         ' 645 x 576 matches MaximumSize and the form Tag.

@@ -3,6 +3,8 @@ Inherits System.Windows.Forms.Form
 
 Private Sub custinputform_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
 If Not Me.Visible Then
+' Mono ends ShowDialog on Hide, but enables the other forms again only for a dialog result.
+If Modal And DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
 
 Else
 Application.DoEvents()

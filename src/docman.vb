@@ -50,6 +50,8 @@ Public Class docmanform
 
     Private Sub docmanform_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
 
+        ' Mono ends ShowDialog on Hide, but enables the other forms again only for a dialog result.
+        If Not Visible And Modal And DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
         If Not Visible Then Exit Sub
 
         If DocManType = 0 Then

@@ -242,6 +242,7 @@ Public Class SupplierTests
         Press(Function() Forms.custForm.DocBut)
         Assert.Contains(Seen, Function(m) m.Contains("Spaces"))
         Dim docs = Run(Function() Forms.docmanform.Docman0.Take(3).Select(Function(d) Trim(d.docname0)).ToList())
+        Assert.True(Run(Function() Forms.custForm.Enabled), "custForm disabled after docman")
         Assert.Contains("http://www.example.com", docs)
         Dim copy = docs.Single(Function(d) d.EndsWith(".Txt"))
         Assert.EndsWith("docman\2_" & Path.GetFileNameWithoutExtension(plan) & ".Txt", copy)
