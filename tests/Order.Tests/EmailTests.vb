@@ -188,16 +188,21 @@ Public Class EmailTests
     End Sub
 
     <Fact>
-    Public Sub EmailingAnOrderAsPDFAttachesTheExportedPDF()
+    Public Sub EmailingAnOrderAsPDFFromTheOrderScreenAttachesTheExportedPDF()
         Dim sink As New Sink
         Setup("127.0.0.1:" & sink.Port)
         LoadAnOrder()
-        Answer = Compose(Nothing)
-        Run(Sub()
-                emailType = 2
-                Forms.listForm.exportToEmail()
-            End Sub)
+        Run(Sub() Forms.ordTopForm.Show())
+        ' the order screen's Email button, PDF picked on its panel, then Send
+        Dim send = Compose(Nothing)
+        Answer = Function(f)
+                     If f IsNot Forms.utilform Then Return send(f)
+                     Forms.utilform.EmPdfBut.PerformClick()
+                     Return Nothing
+                 End Function
+        Click(Run(Function() Forms.ordTopForm.emailBut))
         Dim mail = Assert.Single(sink.Mails)
+        Assert.Equal("1", Run(Function() IvTopRec0.sentEmail0))
         Assert.Contains("application/pdf; name=OrderA1.PDF", mail)
         Assert.Contains(Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("%PDF-")).TrimEnd("="c), mail)
     End Sub
