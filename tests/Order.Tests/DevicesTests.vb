@@ -80,6 +80,18 @@ Public Class DevicesTests
     End Sub
 
     <Fact>
+    Public Sub ClickingASuppliersPhoneCopiesItToTheClipboard()
+        NewDataFolder()
+        Dim copied = Run(Function()
+                             Dim box = Forms.custForm.PhBox
+                             box.Text = "03 5551234"
+                             box.GetType().GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+                             Return Clipboard.GetText()
+                         End Function)
+        Assert.Equal("03 5551234 ", copied)
+    End Sub
+
+    <Fact>
     Public Sub LedgerButtonRunsTheProgramInTheWorkingFolder()
         Dim dir = NewDataFolder()
         Dim ledger = Path.Combine(dir, "Ledger.exe")
