@@ -112,56 +112,6 @@ Public Class DevicesTests
     End Sub
 
     <Fact>
-    Public Sub SupplierPrintLandsInAPdfOfThePdfPrinter()
-        NewDataFolder()
-        Dim name = "Printtest " & Guid.NewGuid().ToString("N").Substring(0, 6)
-        Dim started = DateTime.Now.AddSeconds(-1)
-        StartProgram()
-        Click(Run(Function() Forms.ordform.addbut))
-        Answer = Function(f)
-                     If TypeOf f Is custInputForm Then
-                         CType(f, custInputForm).namebox.Text = name
-                         CType(f, custInputForm).okbut.PerformClick()
-                         Return Nothing
-                     End If
-                     Return DialogResult.OK
-                 End Function
-        Click(Run(Function() Forms.custForm.addbut))
-        Pump(500)
-        Run(Sub()
-                Dim list = Forms.custForm.custlist
-                list.FocusedItem = list.Items(0)
-                list.Items(0).Selected = True
-            End Sub)
-        Answer = Function(f)
-                     If f.Text = "PRINTOUT TYPE" Then Return DialogResult.Yes
-                     If TypeOf f Is utilform Then Return ClickOnce(f, Function(u) u.Printbut)
-                     Return DialogResult.OK
-                 End Function
-        Click(Run(Function() Forms.custForm.printBut))
-        Assert.Contains(Seen, Function(s) s.StartsWith("PRINTOUT TYPE"))
-        Assert.Equal(1, utilShows)
-        Dim text = PrintedSince(started, UCase(name))
-        Assert.Contains(UCase(name), text)
-        Assert.Contains("Supplier No:", text)
-    End Sub
-
-    ''' <summary>The text of a PDF the PDF printer wrote since a time that holds a text, waiting up to 30 s.</summary>
-    Private Function PrintedSince(ByVal started As DateTime, ByVal holding As String) As String
-        Dim pdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        For i = 1 To 60
-            For Each pdf In Directory.GetFiles(pdfs, "*.pdf").Where(Function(f) File.GetLastWriteTime(f) >= started)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim text = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                If text.Contains(holding) Then Return text
-            Next
-            Pump(500)
-        Next
-        Return ""
-    End Function
-
-    <Fact>
     Public Sub TotalsPreviewPrintsToThePdfPrinterAndGivesTheMainWindowBack()
         NewDataFolder()
         Dim started = DateTime.Now.AddSeconds(-1)
@@ -183,7 +133,7 @@ Public Class DevicesTests
         Click(Run(Function() Forms.ordform.printBut))
         Assert.Equal(1, utilShows)
         Assert.True(Run(Function() Forms.ordform.Enabled))
-        Assert.Contains("From Order No.", PrintedSince(started, "From Order No."))
+        Assert.Contains("From Order No.", PrintedText(started, "From Order No."))
     End Sub
 
     <Fact>

@@ -299,23 +299,8 @@ Public Class MainWindowTests
                      Return DialogResult.OK
                  End Function
         Press(Function() Forms.ordform.printBut)
-        Assert.Contains("Order Totals", PrintedSince(before))
+        Assert.Contains("Order Totals", PrintedText(before, "Order Totals"))
     End Sub
-
-    ''' <summary>Text of the first PDF printed to the PDF printer since a time.</summary>
-    Friend Shared Function PrintedSince(ByVal t As Date) As String
-        Dim pdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        For i = 1 To 60
-            Dim f = Directory.GetFiles(pdfs, "*.pdf").Where(Function(x) File.GetLastWriteTime(x) >= t.AddSeconds(-1)).FirstOrDefault()
-            If f IsNot Nothing Then
-                Threading.Thread.Sleep(500)
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & f & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Return p.StandardOutput.ReadToEnd()
-            End If
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
 
     <Fact>
     Public Sub TaxYearAndDateRules()

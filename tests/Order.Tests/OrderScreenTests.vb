@@ -145,20 +145,7 @@ Public Class OrderScreenTests
                  End Function
         Click(Run(Function() Forms.ordTopForm.printBut))
         Assert.Equal("1", Run(Function() ordModule.IvTopRec0.printStat0))
-        Dim pdfDir = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        Dim text As String = ""
-        For t = 1 To 60
-            Threading.Thread.Sleep(500)
-            If Not Directory.Exists(pdfDir) Then Continue For
-            For Each pdf In Directory.GetFiles(pdfDir, "*.pdf")
-                If File.GetLastWriteTime(pdf) < started Then Continue For
-                Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                Dim s = p.StandardOutput.ReadToEnd()
-                p.WaitForExit()
-                If s.Contains("Washers") Then text = s
-            Next
-            If text <> "" Then Exit For
-        Next
+        Dim text = PrintedText(started, "Washers")
         Assert.Contains("Hex bolt 10mm", text)
         Assert.Contains("Washers", text)
     End Sub

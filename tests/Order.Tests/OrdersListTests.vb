@@ -22,23 +22,6 @@ Public Class OrdersListTests
             End Sub)
     End Sub
 
-    ''' <summary>The text of a page printed to the PDF printer since a time, found by a marker.</summary>
-    Private Shared Function PrintedText(ByVal since As DateTime, ByVal marker As String) As String
-        Dim dir = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        For t = 1 To 60
-            If Directory.Exists(dir) Then
-                For Each f In New DirectoryInfo(dir).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since)
-                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                    Dim s = p.StandardOutput.ReadToEnd()
-                    p.WaitForExit()
-                    If s.Contains(marker) Then Return s
-                Next
-            End If
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     ''' <summary>The program started over two books, with every order of both listed.</summary>
     Private Shared Sub ListBothBooks(Optional ByVal findText As String = "")
         NewDataFolder()

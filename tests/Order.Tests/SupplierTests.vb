@@ -189,14 +189,14 @@ Public Class SupplierTests
         PickRow(1)
         Dim t = Now
         Press(Function() Forms.custForm.printBut)
-        Dim one = MainWindowTests.PrintedSince(t)
+        Dim one = PrintedText(t, "Zeta Pipes")
         Assert.Contains("Zeta Pipes", one)
         Assert.DoesNotContain("Alpha Bolts", one)
         printYes = DialogResult.No
         Threading.Thread.Sleep(1500)
         t = Now
         Press(Function() Forms.custForm.printBut)
-        Dim list = MainWindowTests.PrintedSince(t)
+        Dim list = PrintedText(t, "Alpha Bolts")
         Assert.Contains("Alpha Bolts", list)
         Assert.Contains("Zeta Pipes", list)
     End Sub

@@ -132,4 +132,21 @@ Friend Module UI
     Public Sub Click(ByVal c As Control)
         Run(Sub() c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty}))
     End Sub
+
+    ''' <summary>The text of a page the PDF printer wrote since a time, found by a text it holds; waits up to 30 s.</summary>
+    Public Function PrintedText(ByVal since As DateTime, ByVal marker As String) As String
+        Dim dir = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        For t = 1 To 60
+            If Directory.Exists(dir) Then
+                For Each f In New DirectoryInfo(dir).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since)
+                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim s = p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                    If s.Contains(marker) Then Return s
+                Next
+            End If
+            Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
 End Module
