@@ -202,8 +202,8 @@ Partial Class ordTopForm
         Me.helpbox.Location = New System.Drawing.Point(260, 11)
         Me.helpbox.Name = "helpbox"
         Me.helpbox.Size = New System.Drawing.Size(615, 19)
-        Me.helpbox.Tag = "GarroNex Software  08 55501234          info@garronex.example"
-        Me.helpbox.Text = "GarroNex Software  08 55501234 "
+        Me.helpbox.Tag = "Help Box"
+        Me.helpbox.Text = "Help Box"
         Me.helpbox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'toplabel
