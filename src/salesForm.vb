@@ -259,7 +259,7 @@ Partial Public Class salesForm
                             ' Qty 5, so cost0 is 16.
                             temp0(tempENDI).cost0 = (temptot / Qty).ToString
                             ordModule.tot = tot / Qty
-                            temp0(tempENDI).tax0 = Format(((temptot / Qty) / ordModule.tot), "0.##")
+                            temp0(tempENDI).tax0 = Format(ordModule.tot / (temptot / Qty) * 100, "0.##")
                             temp0(tempENDI).Qty0 = Qty.ToString
                         End If
                         ' The grand totals still add each source row on its own, so collating

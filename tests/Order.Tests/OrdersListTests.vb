@@ -23,10 +23,10 @@ Public Class OrdersListTests
     End Sub
 
     ''' <summary>The program started over two books, with every order of both listed.</summary>
-    Private Shared Sub ListBothBooks(Optional ByVal findText As String = "")
+    Private Shared Sub ListBothBooks(Optional ByVal findText As String = "", Optional ByVal orders As Action = Nothing)
         NewDataFolder()
         StartProgram()
-        OrdersInTwoBooks()
+        If orders Is Nothing Then OrdersInTwoBooks() Else orders()
         Click(Run(Function() Forms.ordform.listallbut))
         Pump()
         Dim lf = Run(Function() Forms.listForm)
@@ -118,6 +118,26 @@ Public Class OrdersListTests
         Click(sf.LoadIvbut)
         Assert.True(Run(Function() Forms.ordTopForm.Visible))
         Assert.Equal("Bolt Supplies", Trim(IvTopRec0.name0))
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseHistoryCollate_AMergedPartKeepsItsTaxRate()
+        ' PART1 at 5.00 + 15% tax, 2 on each of two orders: collated, 4 at 5.75 make 23.00.
+        ListBothBooks(, Sub()
+                            SaveSupplierRec(2, "Acme Tools")
+                            SaveStockParts()
+                            For Each n In {SaveNewOrder("A", 2, "Acme Tools", "N", 1, 11.5, , , , True), SaveNewOrder("A", 2, "Acme Tools", "N", 1, 11.5, , , , True)}
+                                Run(Sub()
+                                        loadOrder("A", n) : ivlist0(1).tax0 = "15" : saveOrder("A", n)
+                                    End Sub)
+                            Next
+                        End Sub)
+        Click(Run(Function() Forms.listForm.salesbut))
+        Dim sf = Run(Function() Forms.salesForm)
+        Click(sf.PartsOpt)
+        Click(sf.CollateCk)
+        Dim row = Run(Function() sf.saleslist.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text).ToArray())
+        Assert.Equal({Format(5.75, "currency"), "4", Format(23, "currency")}, row.Skip(3).Take(3))
     End Sub
 
     <Fact>
