@@ -197,14 +197,16 @@ Public Class ordTopForm
         If filling = 1 Or e.RowIndex < 0 Then Exit Sub
         L = e.RowIndex + 1
         A = Trim(lineGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value & "")
+        ' Kept at the record's widths, as lines read from the file are: the print joins part
+        ' number and description.
         Select Case e.ColumnIndex
-            Case 0 : ivlist0(L).Qty0 = A
-            Case 1 : ivlist0(L).partnum0 = A : partlookup(L)
-            Case 2 : ivlist0(L).partname0 = A
-            Case 3 : ivlist0(L).cost0 = A
-            Case 4 : ivlist0(L).tax0 = A
-            Case 5 : ivlist0(L).TotQtyRecv0 = A
-            Case 6 : ivlist0(L).bin0 = A
+            Case 0 : ivlist0(L).Qty0 = LSet(A, 6)
+            Case 1 : ivlist0(L).partnum0 = LSet(A, 15) : partlookup(L)
+            Case 2 : ivlist0(L).partname0 = LSet(A, 45)
+            Case 3 : ivlist0(L).cost0 = LSet(A, 10)
+            Case 4 : ivlist0(L).tax0 = LSet(A, 4)
+            Case 5 : ivlist0(L).TotQtyRecv0 = LSet(A, 10)
+            Case 6 : ivlist0(L).bin0 = LSet(A, 6)
         End Select
         ordtotals()
         filling = 1

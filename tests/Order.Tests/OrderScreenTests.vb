@@ -134,9 +134,8 @@ Public Class OrderScreenTests
         Assert.Equal(Trim(Run(Function() ordModule.IvTopRec0.invTotal0)), Trim(Run(Function() ordModule.IvTopRec0.PartPaid0)))
     End Sub
 
-    <Fact>
-    Public Sub PrintGoesToThePdfPrinterWithTheLines()
-        NewOrderWithTwoLines()
+    ' Print on the order screen, Print on its panel; the printed page's text.
+    Private Function PrintTheOrder() As String
         Dim started = DateTime.Now.AddSeconds(-1)
         Answer = Function(f)
                      If f Is Forms.utilform Then Click(Forms.utilform.Printbut) : Return Nothing
@@ -144,10 +143,23 @@ Public Class OrderScreenTests
                      Return DialogResult.OK
                  End Function
         Click(Run(Function() Forms.ordTopForm.printBut))
+        Return PrintedText(started, "Washers")
+    End Function
+
+    <Fact>
+    Public Sub PrintGoesToThePdfPrinterWithTheLines()
+        NewOrderWithTwoLines()
+        Dim text = PrintTheOrder()
         Assert.Equal("1", Run(Function() ordModule.IvTopRec0.printStat0))
-        Dim text = PrintedText(started, "Washers")
         Assert.Contains("Hex bolt 10mm", text)
         Assert.Contains("Washers", text)
+    End Sub
+
+    <Fact>
+    Public Sub ATypedLinePrintsItsPartNumberApartFromItsDescription()
+        NewOrderWithTwoLines()
+        Run(Sub() Forms.ordTopForm.lineGrid.Rows(1).Cells(1).Value = "X1")
+        Assert.Matches("X1\s+Washers", PrintTheOrder())
     End Sub
 
     <Fact>
