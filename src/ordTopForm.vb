@@ -240,6 +240,8 @@ Public Class ordTopForm
         listForm.printtype()
         If K = 1 Then IvTopRec0.printStat0 = "1"
         Me.BringToFront()
+        ' After each dialog: under Mono the keyboard stays with the hidden dialog.
+        lineGrid.Focus()
     End Sub
 
     Private Sub emailBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles emailBut.Click
@@ -249,6 +251,7 @@ Public Class ordTopForm
         utilform.EmailPanel.Visible = True
         utilform.Width = 239
         utilform.ShowDialog()
+        lineGrid.Focus()
         ' K is 1 for HTML, 2 for PDF and 0 for exit.
         If K = 0 Then
             emailPanel.Visible = False
@@ -260,6 +263,7 @@ Public Class ordTopForm
         If EmailForm.DialogResult <> Windows.Forms.DialogResult.Cancel Then IvTopRec0.sentEmail0 = "1"
         emailPanel.Visible = False
         Me.BringToFront()
+        lineGrid.Focus()
     End Sub
 
     Private Sub docBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles docBut.Click
@@ -269,6 +273,7 @@ Public Class ordTopForm
         docmanform.ShowDialog()
         saveord(0)
         Me.BringToFront()
+        lineGrid.Focus()
     End Sub
 
     Private Sub suppBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles suppBut.Click
@@ -291,6 +296,7 @@ Public Class ordTopForm
         PricesDialogshow = 0
         saveord(1)
         showorder()
+        lineGrid.Focus()
     End Sub
 
     Private Sub credBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles credBut.Click
@@ -310,6 +316,7 @@ Public Class ordTopForm
         Payinputform.ShowDialog()
         IvTopRec0.Stat0 = oldstat
         Me.BringToFront()
+        lineGrid.Focus()
     End Sub
 
     Private Sub texitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles texitbut.Click, exitbut.Click

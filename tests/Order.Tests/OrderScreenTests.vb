@@ -182,6 +182,20 @@ Public Class OrderScreenTests
     End Sub
 
     <Fact>
+    Public Sub EscapeAfterDocumentsReturnsToTheOpener()
+        NewOrderWithTwoLines()
+        Answer = Function(f)
+                     If f Is Forms.docmanform Then Click(Forms.docmanform.ExitBut) : Return Nothing
+                     Return DialogResult.OK
+                 End Function
+        Click(Run(Function() Forms.ordTopForm.docBut))
+        Process.Start("xdotool", "key Escape").WaitForExit()
+        Pump()
+        Assert.False(Run(Function() Forms.ordTopForm.Visible))
+        Assert.True(Run(Function() Forms.ordform.Visible))
+    End Sub
+
+    <Fact>
     Public Sub SupplierIsChangedThroughTheSupplierList()
         NewOrderWithTwoLines()
         Click(Run(Function() Forms.ordTopForm.suppBut))
