@@ -259,6 +259,9 @@ Public Class ordTopForm
         End If
         emailType = K
         doctype = Val(CompSetup0.ordLayout0)
+        ' Prices and totals shown as listForm.printtype sets them for a print.
+        printToT = 6
+        If CompSetup0.OAskAmounts0 = "1" Then printToT = MsgBox("Do you wish to show item Prices on Order?" & vbCr & vbCr & "Note this message can be turned off in setup", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Print Order")
         listForm.exportToEmail()
         If EmailForm.DialogResult <> Windows.Forms.DialogResult.Cancel Then IvTopRec0.sentEmail0 = "1"
         emailPanel.Visible = False

@@ -187,24 +187,40 @@ Public Class EmailTests
         Assert.Contains("Blue widget", mail)
     End Sub
 
+    ''' <summary>The loaded order emailed through the order screen's Email button, PDF or HTML picked
+    ''' on its panel, then Send; the mail kept.</summary>
+    Private Function EmailFromTheOrderScreen(ByVal sink As Sink, ByVal pdf As Boolean) As String
+        Run(Sub() Forms.ordTopForm.Show())
+        Dim send = Compose(Nothing)
+        Answer = Function(f)
+                     If f IsNot Forms.utilform Then Return send(f)
+                     If pdf Then Forms.utilform.EmPdfBut.PerformClick() Else Forms.utilform.EmHtmlBut.PerformClick()
+                     Return Nothing
+                 End Function
+        Click(Run(Function() Forms.ordTopForm.emailBut))
+        Return Assert.Single(sink.Mails)
+    End Function
+
     <Fact>
     Public Sub EmailingAnOrderAsPDFFromTheOrderScreenAttachesTheExportedPDF()
         Dim sink As New Sink
         Setup("127.0.0.1:" & sink.Port)
         LoadAnOrder()
-        Run(Sub() Forms.ordTopForm.Show())
-        ' the order screen's Email button, PDF picked on its panel, then Send
-        Dim send = Compose(Nothing)
-        Answer = Function(f)
-                     If f IsNot Forms.utilform Then Return send(f)
-                     Forms.utilform.EmPdfBut.PerformClick()
-                     Return Nothing
-                 End Function
-        Click(Run(Function() Forms.ordTopForm.emailBut))
-        Dim mail = Assert.Single(sink.Mails)
+        Dim mail = EmailFromTheOrderScreen(sink, True)
         Assert.Equal("1", Run(Function() IvTopRec0.sentEmail0))
         Assert.Contains("application/pdf; name=OrderA1.PDF", mail)
         Assert.Contains(Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("%PDF-")).TrimEnd("="c), mail)
+    End Sub
+
+    <Fact>
+    Public Sub AnOrderEmailedFromTheOrderScreenShowsItsPricesAndTotal()
+        Dim sink As New Sink
+        Setup("127.0.0.1:" & sink.Port)
+        LoadAnOrder()
+        Dim mail = EmailFromTheOrderScreen(sink, False)
+        ' 3 at 10.00, no tax
+        Assert.Contains("10.00", mail)
+        Assert.Contains("30.00", mail)
     End Sub
 
 End Class

@@ -116,6 +116,7 @@ Friend Module UI
                 ordModule.tagCompany = 0
                 ordModule.loadtest = 0
                 ordModule.IvArayEndi = 0
+                ordModule.printToT = 0
             End Sub)
         Answer = Nothing
         Seen.Clear()
