@@ -142,15 +142,17 @@ Public Class ordTopForm
             rtot = rtot + (ucost + utax) * Val(ivlist0(L).TotQtyRecv0)
         Next
         IvTopRec0.PageLen0 = lastline.ToString
-        IvTopRec0.invtaxtot0 = Format(ttot, "0.00")
+        ' Amounts zero-padded to the record's widths, as the suite's amount records keep them, so
+        ' the orders list's text sort on the total follows the amounts.
+        IvTopRec0.invtaxtot0 = Format(ttot, "0000000.00;-000000.00")
         ctot = ctot + ttot + Val(IvTopRec0.LabourTot0)
         ' Setup tick: the order total rounded to 5 cents.
         If Val(CompSetup0.Oround0) = 1 Then ctot = Math.Round(ctot * 20, MidpointRounding.AwayFromZero) / 20
-        IvTopRec0.invTotal0 = Format(ctot, "0.00")
+        IvTopRec0.invTotal0 = Format(ctot, "00000000.00;-0000000.00")
         If IvTopRec0.Stat0 = "P" Or IvTopRec0.Stat0 = "C" Then
-            IvTopRec0.PartPaid0 = IvTopRec0.invTotal0
+            IvTopRec0.PartPaid0 = Format(ctot, "0000000.00;-000000.00")
         Else
-            IvTopRec0.PartPaid0 = Format(rtot, "0.00")
+            IvTopRec0.PartPaid0 = Format(rtot, "0000000.00;-000000.00")
         End If
     End Sub
 

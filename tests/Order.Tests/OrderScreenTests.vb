@@ -112,8 +112,8 @@ Public Class OrderScreenTests
         Assert.Equal("BOLT10", Cell(0, 1))
         Assert.Equal("Washers", Cell(1, 2))
         ' 5 x 2.50 + 3 x 1.00, tax 10% of both, freight 2.00.
-        Assert.Equal("1.55", Trim(Run(Function() ordModule.IvTopRec0.invtaxtot0)))
-        Assert.Equal("19.05", Trim(Run(Function() ordModule.IvTopRec0.invTotal0)))
+        Assert.Equal(1.55, Val(Run(Function() ordModule.IvTopRec0.invtaxtot0)))
+        Assert.Equal(19.05, Val(Run(Function() ordModule.IvTopRec0.invTotal0)))
         Assert.Equal("2", Trim(Run(Function() ordModule.IvTopRec0.PageLen0)))
         Assert.Equal(Format(13.75, "c"), Cell(0, 7))
     End Sub
@@ -131,7 +131,7 @@ Public Class OrderScreenTests
         Assert.Equal(2.8, Val(part.buy0))
         Assert.Equal("Filled", Run(Function() Forms.ordTopForm.statLabel.Text))
         Assert.Equal("5", Cell(0, 5))
-        Assert.Equal(Trim(Run(Function() ordModule.IvTopRec0.invTotal0)), Trim(Run(Function() ordModule.IvTopRec0.PartPaid0)))
+        Assert.Equal(Val(Run(Function() ordModule.IvTopRec0.invTotal0)), Val(Run(Function() ordModule.IvTopRec0.PartPaid0)))
     End Sub
 
     ' Print on the order screen, Print on its panel; the printed page's text.
@@ -238,7 +238,28 @@ Public Class OrderScreenTests
         Pump()
         Assert.True(Run(Function() Forms.ordTopForm.Visible))
         Assert.Equal("BOLT10", Cell(0, 1))
-        Assert.Equal("19.05", Trim(Run(Function() ordModule.IvTopRec0.invTotal0)))
+        Assert.Equal(19.05, Val(Run(Function() ordModule.IvTopRec0.invTotal0)))
+    End Sub
+
+    <Fact>
+    Public Sub TheOrdersListSortedOnTotalFollowsTheAmounts()
+        NewOrderWithTwoLines()
+        Click(Run(Function() Forms.ordTopForm.texitbut))
+        ' A second order: one line at 5.00.
+        Click(Run(Function() Forms.ordform.addbut))
+        Pump()
+        PickSupplier(3)
+        Click(Run(Function() Forms.custForm.OrderBut))
+        Pump()
+        Run(Sub() Forms.ordTopForm.lineGrid.Rows(0).Cells(3).Value = "5.00")
+        Click(Run(Function() Forms.ordTopForm.texitbut))
+        Click(Run(Function() Forms.ordform.listallbut))
+        Pump()
+        Dim lf = Run(Function() Forms.listForm)
+        Click(lf.AllActBut)
+        Click(lf.OkTopBut)
+        OrdersListTests.Raise(lf.Listall, "OnColumnClick", New ColumnClickEventArgs(9))
+        Assert.Equal({5.0, 19.05}, Run(Function() {Val(ordModule.IvAray0(1).invTotal0), Val(ordModule.IvAray0(2).invTotal0)}))
     End Sub
 
     <Fact>
@@ -255,8 +276,8 @@ Public Class OrderScreenTests
             End Sub)
         Assert.Equal("10", Cell(2, 4))
         ' 19.05 + 0.33 + 0.033 = 19.413, tax 1.55 + 0.033.
-        Assert.Equal("1.58", Trim(Run(Function() ordModule.IvTopRec0.invtaxtot0)))
-        Assert.Equal("19.40", Trim(Run(Function() ordModule.IvTopRec0.invTotal0)))
+        Assert.Equal(1.58, Val(Run(Function() ordModule.IvTopRec0.invtaxtot0)))
+        Assert.Equal(19.4, Val(Run(Function() ordModule.IvTopRec0.invTotal0)))
         Assert.Equal("3", Trim(Run(Function() ordModule.IvTopRec0.PageLen0)))
     End Sub
 End Class

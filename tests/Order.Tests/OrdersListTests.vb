@@ -7,7 +7,7 @@ Imports System.IO
 Public Class OrdersListTests
 
     ''' <summary>Raises a protected On... event method of a control, as the mouse or keyboard would.</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal args As EventArgs)
+    Friend Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal args As EventArgs)
         Run(Sub() c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args}))
     End Sub
 
