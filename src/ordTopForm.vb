@@ -142,15 +142,17 @@ Public Class ordTopForm
             rtot = rtot + (ucost + utax) * Val(ivlist0(L).TotQtyRecv0)
         Next
         IvTopRec0.PageLen0 = lastline.ToString
-        IvTopRec0.invtaxtot0 = Format(ttot, "0.00")
+        ' Amounts zero-padded to the record's widths, as the suite's amount records keep them, so
+        ' the orders list's text sort on the total follows the amounts.
+        IvTopRec0.invtaxtot0 = Format(ttot, "0000000.00;-000000.00")
         ctot = ctot + ttot + Val(IvTopRec0.LabourTot0)
         ' Setup tick: the order total rounded to 5 cents.
         If Val(CompSetup0.Oround0) = 1 Then ctot = Math.Round(ctot * 20, MidpointRounding.AwayFromZero) / 20
-        IvTopRec0.invTotal0 = Format(ctot, "0.00")
+        IvTopRec0.invTotal0 = Format(ctot, "00000000.00;-0000000.00")
         If IvTopRec0.Stat0 = "P" Or IvTopRec0.Stat0 = "C" Then
-            IvTopRec0.PartPaid0 = IvTopRec0.invTotal0
+            IvTopRec0.PartPaid0 = Format(ctot, "0000000.00;-000000.00")
         Else
-            IvTopRec0.PartPaid0 = Format(rtot, "0.00")
+            IvTopRec0.PartPaid0 = Format(rtot, "0000000.00;-000000.00")
         End If
     End Sub
 
@@ -197,14 +199,16 @@ Public Class ordTopForm
         If filling = 1 Or e.RowIndex < 0 Then Exit Sub
         L = e.RowIndex + 1
         A = Trim(lineGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value & "")
+        ' Kept at the record's widths, as lines read from the file are: the print joins part
+        ' number and description.
         Select Case e.ColumnIndex
-            Case 0 : ivlist0(L).Qty0 = A
-            Case 1 : ivlist0(L).partnum0 = A : partlookup(L)
-            Case 2 : ivlist0(L).partname0 = A
-            Case 3 : ivlist0(L).cost0 = A
-            Case 4 : ivlist0(L).tax0 = A
-            Case 5 : ivlist0(L).TotQtyRecv0 = A
-            Case 6 : ivlist0(L).bin0 = A
+            Case 0 : ivlist0(L).Qty0 = LSet(A, 6)
+            Case 1 : ivlist0(L).partnum0 = LSet(A, 15) : partlookup(L)
+            Case 2 : ivlist0(L).partname0 = LSet(A, 45)
+            Case 3 : ivlist0(L).cost0 = LSet(A, 10)
+            Case 4 : ivlist0(L).tax0 = LSet(A, 4)
+            Case 5 : ivlist0(L).TotQtyRecv0 = LSet(A, 10)
+            Case 6 : ivlist0(L).bin0 = LSet(A, 6)
         End Select
         ordtotals()
         filling = 1
@@ -238,6 +242,8 @@ Public Class ordTopForm
         listForm.printtype()
         If K = 1 Then IvTopRec0.printStat0 = "1"
         Me.BringToFront()
+        ' After each dialog: under Mono the keyboard stays with the hidden dialog.
+        lineGrid.Focus()
     End Sub
 
     Private Sub emailBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles emailBut.Click
@@ -247,6 +253,7 @@ Public Class ordTopForm
         utilform.EmailPanel.Visible = True
         utilform.Width = 239
         utilform.ShowDialog()
+        lineGrid.Focus()
         ' K is 1 for HTML, 2 for PDF and 0 for exit.
         If K = 0 Then
             emailPanel.Visible = False
@@ -254,10 +261,14 @@ Public Class ordTopForm
         End If
         emailType = K
         doctype = Val(CompSetup0.ordLayout0)
+        ' Prices and totals shown as listForm.printtype sets them for a print.
+        printToT = 6
+        If CompSetup0.OAskAmounts0 = "1" Then printToT = MsgBox("Do you wish to show item Prices on Order?" & vbCr & vbCr & "Note this message can be turned off in setup", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Print Order")
         listForm.exportToEmail()
         If EmailForm.DialogResult <> Windows.Forms.DialogResult.Cancel Then IvTopRec0.sentEmail0 = "1"
         emailPanel.Visible = False
         Me.BringToFront()
+        lineGrid.Focus()
     End Sub
 
     Private Sub docBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles docBut.Click
@@ -267,6 +278,7 @@ Public Class ordTopForm
         docmanform.ShowDialog()
         saveord(0)
         Me.BringToFront()
+        lineGrid.Focus()
     End Sub
 
     Private Sub suppBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles suppBut.Click
@@ -289,6 +301,7 @@ Public Class ordTopForm
         PricesDialogshow = 0
         saveord(1)
         showorder()
+        lineGrid.Focus()
     End Sub
 
     Private Sub credBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles credBut.Click
@@ -308,6 +321,7 @@ Public Class ordTopForm
         Payinputform.ShowDialog()
         IvTopRec0.Stat0 = oldstat
         Me.BringToFront()
+        lineGrid.Focus()
     End Sub
 
     Private Sub texitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles texitbut.Click, exitbut.Click
