@@ -42,7 +42,7 @@ Public Class OrdersListTests
         Dim lf = Run(Function() Forms.listForm)
         Assert.Equal(4, IvArayEndi)
         Assert.Equal(Format(352, "currency"), Run(Function() lf.totLabel.Text))
-        ' Sort on the Total column, then type-ahead "B1" sorts back on Order and finds B1.
+        ' Sort on the Printed column, then type-ahead "B1" sorts back on Order and finds B1.
         Raise(lf.Listall, "OnColumnClick", New ColumnClickEventArgs(8))
         Assert.StartsWith("*", Run(Function() lf.Listall.Columns(8).Text))
         Raise(lf.Listall, "OnKeyPress", New KeyPressEventArgs("B"c))
