@@ -338,7 +338,7 @@ Repeat:
         On Error Resume Next
         Dim TIM As Integer
         TIM = custlist.FocusedItem.Index
-        custrecnum = Val(custtemparay0(TIM + 1).custnum0)
+        If custInputForm.Visible = False Then custrecnum = Val(custtemparay0(TIM + 1).custnum0)
 
         findLabel.Text = UCase(keysfind)
         Timer1.Enabled = True

@@ -87,6 +87,16 @@ Public Class SupplierTests
     End Sub
 
     <Fact>
+    Public Sub AltAAddsANewSupplierThoughTheKeysReleaseReachesTheList()
+        StartWithSuppliers("Alpha Co", "Beta Co")
+        PickRow(0)
+        ' Mono: Alt+A opens the new supplier's window, and the key's release then reaches the list
+        Run(Sub() AddHandler Forms.custInputForm.VisibleChanged, Sub() Forms.custForm.GetType().GetMethod("custlist_KeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.custForm, {Nothing, New KeyEventArgs(Keys.A)}))
+        AddSupplier("Gamma Co", "Hobart")
+        Assert.Equal("Alpha Co,Beta Co,Gamma Co", Rows())
+    End Sub
+
+    <Fact>
     Public Sub UndeleteIsRefusedOnceTheSlotIsRefilled()
         StartWithSuppliers("Zeta Pipes", "Alpha Bolts")
         PickRow(0)
