@@ -727,9 +727,7 @@ L0:
 
                 Rub = currentdirectory & "docman\" & Mid(Docman0(DocArayNum).docname0, lastSlash + 2, Len(Docman0(DocArayNum).docname0) - (lastSlash + 1))
 
-                PictureBox1.ImageLocation = Rub
-
-                PictureBox1.Load()
+                PictureBox1.Load(Trim(Rub))
                 PictureBox1.Visible = True
             Else
                 PictureBox1.Visible = False

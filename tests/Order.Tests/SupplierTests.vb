@@ -274,6 +274,35 @@ Public Class SupplierTests
     End Sub
 
     <Fact>
+    Public Sub APictureDocumentShowsInThePreview()
+        StartWithSuppliers("Zeta Pipes")
+        Dim pic = Path.Combine(Path.GetTempPath(), "pic" & Guid.NewGuid().ToString("N").Substring(0, 6) & ".png")
+        Using b As New Bitmap(7, 5)
+            b.Save(pic, Imaging.ImageFormat.Png)
+        End Using
+        Dim ticks = 0, sizes As New List(Of String)
+        Answer = Function(f)
+                     If f IsNot Forms.docmanform Then Return DialogResult.Yes
+                     Dim d = Forms.docmanform
+                     ticks += 1
+                     If ticks = 1 AndAlso d.DocList.Items.Count = 0 Then
+                         Dim drop As New DataObject(DataFormats.FileDrop, New String() {pic})
+                         d.GetType().GetMethod("DocList_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {Nothing, New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+                         PressNow(d.docOKsave)
+                     End If
+                     If ticks = 1 Then PressNow(d.DocList)
+                     ' a second for the preview, and for Mono's background load of it
+                     If ticks = 20 Then sizes.Add(d.PictureBox1.Image.Size.ToString()) : PressNow(d.ExitBut) : ticks = 0
+                     Return Nothing
+                 End Function
+        PickRow(0)
+        Press(Function() Forms.custForm.DocBut)
+        ' again, with the list read back from the file
+        Press(Function() Forms.custForm.DocBut)
+        Assert.Equal({"{Width=7, Height=5}", "{Width=7, Height=5}"}, sizes)
+    End Sub
+
+    <Fact>
     Public Sub RenameASalespersonAndListTheSuppliersOrders()
         StartWithSuppliers("Zeta Pipes", "Alpha Bolts")
         NewOrder(1)
