@@ -69,10 +69,10 @@ Public Class EmailForm
             mail.Subject = subject
             mail.Body = message
             If Trim(html) <> "" Then
-                mail.Body = Replace(message, vbCrLf, "<BR>") & "<BR>" & html
+                mail.Body = Replace(Replace(message, vbCrLf, vbLf), vbLf, "<BR>") & "<BR>" & html
                 mail.IsBodyHtml = True
             ElseIf attachLHeadFile Then
-                mail.Body = letterheadhtml() & Replace(message, vbCrLf, "<BR>")
+                mail.Body = letterheadhtml() & Replace(Replace(message, vbCrLf, vbLf), vbLf, "<BR>")
                 mail.IsBodyHtml = True
             End If
             If attachments IsNot Nothing Then

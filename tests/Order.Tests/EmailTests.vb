@@ -134,6 +134,15 @@ Public Class EmailTests
     End Sub
 
     <Fact>
+    Public Sub EachLineOfTheMessageIsALineOfTheHTMLMail()
+        Dim sink As New Sink
+        Setup("127.0.0.1:" & sink.Port)
+        Answer = Compose("Dear Sir," & vbCrLf & "Please send" & vbLf & "the catalogue.")
+        Click(Run(Function() Forms.custForm.Emailbut))
+        Assert.Contains("Dear Sir,<BR>Please send<BR>the catalogue.", Assert.Single(sink.Mails))
+    End Sub
+
+    <Fact>
     Public Sub CancellingTheComposeWindowSendsNothing()
         Dim sink As New Sink
         Setup("127.0.0.1:" & sink.Port)
