@@ -81,6 +81,8 @@ Partial Public Class custForm
 			If Modal And DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
 			Exit Sub
 		End If
+		' Mono's ShowDialog disables every open form, this one too when it was shown and hidden before.
+		If Modal Then Enabled = True
 		loadone("SNamedata.bw1", H, 0, 0, custln)
 		' The list is reloaded when a header read gives H greater than custendi.
 		If H > custendi Then

@@ -64,6 +64,27 @@ Public Class OrdersListTests
     End Sub
 
     <Fact>
+    Public Sub OneSupplierJob_PicksOnTheSupplierScreenShownBefore()
+        StartWithSuppliers("Zeta Pipes", "Alpha Bolts")
+        NewOrder(1)
+        NewOrder(0)
+        ' the supplier screen was shown and hidden by the orders above
+        Click(Run(Function() Forms.ordform.listallbut))
+        Dim enabled As Boolean
+        Answer = Function(f)
+                     If f IsNot Forms.custForm Then Return DialogResult.OK
+                     enabled = f.Enabled
+                     PickRow(1)
+                     PressNow(Forms.custForm.Selectbut)
+                     Return Nothing
+                 End Function
+        Click(Run(Function() Forms.listForm.OneActBut))
+        Assert.True(enabled, "supplier screen disabled")
+        Click(Run(Function() Forms.listForm.OkTopBut))
+        Assert.Equal("1 A1", IvArayEndi & " " & IvAray0(1).IPre0 & IvAray0(1).recordnum0)
+    End Sub
+
+    <Fact>
     Public Sub PrintListJob_PrintsTheFoundOrdersWithTotals()
         ListBothBooks("WIDGET")
         Dim lf = Run(Function() Forms.listForm)
