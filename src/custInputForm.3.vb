@@ -29,6 +29,8 @@ Partial Public Class custInputForm
         okbut_Click(sender, e)
         doctype = 1
         custForm.printtype()
+        ' printtype raises the supplier list; this window stays open above it, as after Documents.
+        BringToFront()
     End Sub
 
     Private Sub Docbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Docbut.Click
