@@ -302,9 +302,9 @@ L1:
         End If
         If newfile.Length <> 0 And OpenFileDialog1.CheckFileExists Then
             If NetPath = "" Then
-                Rub = BCaseF(currentdirectory & "docman\" & Trim(findindex) & "_" & Rub)
+                Rub = currentdirectory & "docman\" & BCaseF(Trim(findindex) & "_" & Rub)
             Else
-                Rub = BCaseF(NetPath & "docman\" & Trim(findindex) & "_" & Rub)
+                Rub = NetPath & "docman\" & BCaseF(Trim(findindex) & "_" & Rub)
             End If
             Dim fileinf As New System.IO.FileInfo(Rub)
             If fileinf.Exists Then
@@ -621,9 +621,9 @@ L0:
             If newfile.Length <> 0 Then
 
                 If NetPath = "" Then
-                    Rub = BCaseF(currentdirectory & "docman\" & Trim(findindex) & "_" & Rub)
+                    Rub = currentdirectory & "docman\" & BCaseF(Trim(findindex) & "_" & Rub)
                 Else
-                    Rub = BCaseF(NetPath & "docman\" & Trim(findindex) & "_" & Rub)
+                    Rub = NetPath & "docman\" & BCaseF(Trim(findindex) & "_" & Rub)
                 End If
                 Dim fileinf As New System.IO.FileInfo(Rub)
                 If fileinf.Exists Then

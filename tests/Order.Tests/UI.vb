@@ -104,7 +104,7 @@ Friend Module UI
                     prop.SetValue(all, Nothing)
                 Next
             End Sub)
-        Dim dir = Path.Combine(Path.GetTempPath(), "ordtest-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim dir = Path.Combine(Path.GetTempPath(), "ord.test-" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(dir)
         For Each wav In {"posnot.wav", "poscans.wav", "posmbox.wav"}
             Dim src = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, wav)
