@@ -883,13 +883,13 @@ L0:     On Error Resume Next
                 ElseIf SortIndex = 2 Then
                     Return partname0
                 ElseIf SortIndex = 3 Then
-                    Return Format((Val(CurrQtyRecv0)), "0000000.00")
+                    Return Format(Val(cost0) * (1 + Val(tax0) / 100), "0000000.00")
                 ElseIf SortIndex = 4 Then
                     Return Format((Val(Qty0)), "00000.00")
                 ElseIf SortIndex = 5 Then
-                    ' The key is the product CurrQtyRecv0 × Qty0, so lines sort by their combined
-                    ' quantity.
-                    Return Format((Val(CurrQtyRecv0) * Val(Qty0)), "0000000.00")
+                    ' The keys of 3 and 5 are the unit cost with its tax and that × Qty0, as the
+                    ' purchase history shows them.
+                    Return Format(Val(cost0) * (1 + Val(tax0) / 100) * Val(Qty0), "0000000.00")
                 ElseIf SortIndex = 6 Then
                     Return spare0 & linkQty0 & bin0
                 ElseIf SortIndex = 7 Then

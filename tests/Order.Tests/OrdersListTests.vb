@@ -142,6 +142,29 @@ Public Class OrdersListTests
     End Sub
 
     <Fact>
+    Public Sub PurchaseHistorySortsOnTheUnitAndTotalWithTaxItShows()
+        ' lines of 2 x 5.00 +10%, 9 x 3.00 and 1 x 8.00 +50%: by unit 3.00 5.50 12.00, by total 11.00 12.00 27.00
+        ListBothBooks(, Sub()
+                            SaveSupplierRec(2, "Acme Tools")
+                            Dim n = SaveNewOrder("A", 2, "Acme Tools", "N", 3, 50)
+                            Run(Sub()
+                                    loadOrder("A", n)
+                                    ivlist0(2).Qty0 = "9" : ivlist0(2).cost0 = "3" : ivlist0(2).tax0 = "0"
+                                    ivlist0(3).Qty0 = "1" : ivlist0(3).cost0 = "8" : ivlist0(3).tax0 = "50"
+                                    saveOrder("A", n)
+                                End Sub)
+                        End Sub)
+        Click(Run(Function() Forms.listForm.salesbut))
+        Dim sf = Run(Function() Forms.salesForm)
+        For Each col In {3, 5}
+            SelectRows(sf.saleslist, 0)
+            Raise(sf.saleslist, "OnColumnClick", New ColumnClickEventArgs(col))
+            Dim shown = Run(Function() Enumerable.Range(0, sf.saleslist.Items.Count).Select(Function(i) Decimal.Parse(sf.saleslist.Items(i).SubItems(col).Text, Globalization.NumberStyles.Currency)).ToList())
+            Assert.Equal(shown.OrderBy(Function(x) x), shown)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub PurchaseHistoryCollate_AMergedPartKeepsItsTaxRate()
         ' PART1 at 5.00 + 15% tax, 2 on each of two orders: collated, 4 at 5.75 make 23.00.
         ListBothBooks(, Sub()
