@@ -212,6 +212,32 @@ Public Class SupplierTests
     End Sub
 
     <Fact>
+    Public Sub PrintOnTheSupplierWindowLeavesItInFrontToTypeInAndSave()
+        StartWithSuppliers("Zeta Pipes", "Alpha Bolts")
+        PickRow(0)
+        Answer = Function(f)
+                     If f Is Forms.utilform Then PressNow(Forms.utilform.PExitbut) : Return Nothing
+                     If f IsNot Forms.custInputForm OrElse Forms.custInputForm.topLabel.Text = "" Then Return Nothing
+                     f.Tag = "answered"
+                     f.BeginInvoke(Sub()
+                                       PressNow(Forms.custInputForm.Printbut)
+                                       ' then a user clicks into a field, types and clicks Ok Save
+                                       Dim box = Forms.custInputForm.Contactbox.PointToScreen(New Point(8, 8))
+                                       Dim ok = Forms.custInputForm.okbut.PointToScreen(New Point(20, 20))
+                                       Process.Start("sh", String.Format("-c ""sleep 1; xdotool mousemove {0} {1} click 1; xdotool type --delay 50 Ann; xdotool mousemove {2} {3} click 1""", box.X, box.Y, ok.X, ok.Y))
+                                   End Sub)
+                     Return Nothing
+                 End Function
+        ' a window left behind the list would never close: end it so the test fails rather than hangs
+        Threading.Tasks.Task.Delay(15000).ContinueWith(Sub(x) Run(Sub() If Forms.custInputForm.Visible Then Forms.custInputForm.DialogResult = DialogResult.Cancel))
+        Run(Sub() Forms.custInputForm.topLabel.Text = "")
+        Press(Function() Forms.custForm.changebut)
+        Run(Sub() Forms.custInputForm.Tag = Nothing)
+        Run(Sub() loadone("SNamedata.bw1", 0, 3, 10, custln))
+        Assert.Equal("Alpha Bolts|Ann", Trim(custrec0.name0) & "|" & Trim(custrec0.contact0))
+    End Sub
+
+    <Fact>
     Public Sub DocumentsOfASupplier()
         Dim dir = StartWithSuppliers("Zeta Pipes", "Alpha Bolts")
         Dim plan = Path.Combine(Path.GetTempPath(), "plan" & Guid.NewGuid().ToString("N").Substring(0, 6) & ".txt")
@@ -255,7 +281,7 @@ Public Class SupplierTests
         Assert.True(Run(Function() Forms.custForm.Enabled), "custForm disabled after docman")
         Assert.Contains("http://www.example.com", docs)
         Dim copy = docs.Single(Function(d) d.EndsWith(".Txt"))
-        Assert.EndsWith("docman\2_" & Path.GetFileNameWithoutExtension(plan) & ".Txt", copy)
+        Assert.Equal(dir & "\docman\2_" & Path.GetFileNameWithoutExtension(plan) & ".Txt", copy)
         Assert.Equal("price list", File.ReadAllText(copy))
         Run(Sub() loadone("SNamedata.bw1", 0, 2, 10, custln))
         Assert.Equal("1", custrec0.doc0)
