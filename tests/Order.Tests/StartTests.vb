@@ -40,7 +40,7 @@ Public Class StartTests
         Dim program = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.WorkingDirectory = dir, .UseShellExecute = False})
         Try
             ' the main window, the two new-file notes answered, then its Exit Orders button
-            Dim script = "W=$(xdotool search --sync --name 'Orders -' | head -1); sleep 2; xdotool key Return; sleep 1; xdotool key Return; sleep 1; xdotool mousemove --window $W 314 453 click 1"
+            Dim script = "W=$(xdotool search --sync --name 'Orders -' | head -1); for i in 1 2; do xdotool search --sync --onlyvisible --name '^Order$'; sleep 1; xdotool key Return; sleep 1; done; xdotool mousemove --window $W 314 453 click 1"
             Process.Start("sh", "-c """ & script & """").WaitForExit(30000)
             Assert.True(program.WaitForExit(15000), "the program did not end")
             Assert.True(New FileInfo(Path.Combine(dir, "OrdSetup.fil")).Length > 0, "the setups were not saved") ' the start leaves it empty
