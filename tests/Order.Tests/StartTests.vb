@@ -39,8 +39,8 @@ Public Class StartTests
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Order.exe")
         Dim program = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.WorkingDirectory = dir, .UseShellExecute = False})
         Try
-            ' the main window, the two new-file notes answered, then its Exit Orders button
-            Dim script = "W=$(xdotool search --sync --name 'Orders -' | head -1); for i in 1 2; do xdotool search --sync --onlyvisible --name '^Order$'; sleep 1; xdotool key Return; sleep 1; done; xdotool mousemove --window $W 314 453 click 1"
+            ' the main window, the new-file notes answered by their OK buttons until none comes for 3 s, then its Exit Orders button
+            Dim script = "W=$(xdotool search --sync --name 'Orders -' | head -1); xdotool search --sync --onlyvisible --name '^Order$'; n=0; while [ $n -lt 3 ]; do B=$(xdotool search --onlyvisible --name '^Order$' | head -1); if [ $B ]; then n=0; sleep 1; eval $(xdotool getwindowgeometry --shell $B); xdotool mousemove --window $B $((WIDTH / 2)) $((HEIGHT - 22)) click 1; else n=$((n + 1)); fi; sleep 1; done; xdotool mousemove --window $W 314 453 click 1"
             Process.Start("sh", "-c """ & script & """").WaitForExit(30000)
             Assert.True(program.WaitForExit(15000), "the program did not end")
             Assert.True(New FileInfo(Path.Combine(dir, "OrdSetup.fil")).Length > 0, "the setups were not saved") ' the start leaves it empty
