@@ -196,9 +196,12 @@ Public Class EmailTests
         Assert.Contains("Blue widget", mail)
     End Sub
 
-    ''' <summary>The loaded order emailed through the order screen's Email button, PDF or HTML picked
-    ''' on its panel, then Send; the mail kept.</summary>
-    Private Function EmailFromTheOrderScreen(ByVal sink As Sink, ByVal pdf As Boolean) As String
+    ''' <summary>An order loaded and emailed through the order screen's Email button, PDF or HTML
+    ''' picked on its panel, then Send; the mail kept.</summary>
+    Private Function EmailFromTheOrderScreen(ByVal pdf As Boolean) As String
+        Dim sink As New Sink
+        Setup("127.0.0.1:" & sink.Port)
+        LoadAnOrder()
         Run(Sub() Forms.ordTopForm.Show())
         Dim send = Compose(Nothing)
         Answer = Function(f)
@@ -212,10 +215,7 @@ Public Class EmailTests
 
     <Fact>
     Public Sub EmailingAnOrderAsPDFFromTheOrderScreenAttachesTheExportedPDF()
-        Dim sink As New Sink
-        Setup("127.0.0.1:" & sink.Port)
-        LoadAnOrder()
-        Dim mail = EmailFromTheOrderScreen(sink, True)
+        Dim mail = EmailFromTheOrderScreen(True)
         Assert.Equal("1", Run(Function() IvTopRec0.sentEmail0))
         Assert.Contains("application/pdf; name=OrderA1.PDF", mail)
         Assert.Contains(Convert.ToBase64String(Text.Encoding.ASCII.GetBytes("%PDF-")).TrimEnd("="c), mail)
@@ -223,10 +223,7 @@ Public Class EmailTests
 
     <Fact>
     Public Sub AnOrderEmailedFromTheOrderScreenShowsItsPricesAndTotal()
-        Dim sink As New Sink
-        Setup("127.0.0.1:" & sink.Port)
-        LoadAnOrder()
-        Dim mail = EmailFromTheOrderScreen(sink, False)
+        Dim mail = EmailFromTheOrderScreen(False)
         ' 3 at 10.00, no tax
         Assert.Contains("10.00", mail)
         Assert.Contains("30.00", mail)
