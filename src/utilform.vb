@@ -28,7 +28,8 @@ Partial Public Class utilform
             showCk.Checked = False
         End If
         ' Under Mono, SetTopLevel(True) shows a hidden form again, so Hide would not end ShowDialog.
-        If Visible Then Me.SetTopLevel(True)
+        ' TopMost: a window manager would otherwise open this modal menu behind the tool windows.
+        If Visible Then Me.SetTopLevel(True) : TopMost = True
         If inputPanel.Visible Then
             ' Selecting all lets new typing replace the previous value.
             TextBox.SelectAll()

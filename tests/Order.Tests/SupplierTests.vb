@@ -213,28 +213,51 @@ Public Class SupplierTests
 
     <Fact>
     Public Sub PrintOnTheSupplierWindowLeavesItInFrontToTypeInAndSave()
+        ' Under a window manager, which would keep the tool windows over the print menu.
+        Dim wm = Process.Start("openbox")
         StartWithSuppliers("Zeta Pipes", "Alpha Bolts")
         PickRow(0)
         Answer = Function(f)
-                     If f Is Forms.utilform Then PressNow(Forms.utilform.PExitbut) : Return Nothing
-                     If f IsNot Forms.custInputForm OrElse Forms.custInputForm.topLabel.Text = "" Then Return Nothing
-                     f.Tag = "answered"
-                     f.BeginInvoke(Sub()
-                                       PressNow(Forms.custInputForm.Printbut)
-                                       ' then a user clicks into a field, types and clicks Ok Save
-                                       Dim box = Forms.custInputForm.Contactbox.PointToScreen(New Point(8, 8))
-                                       Dim ok = Forms.custInputForm.okbut.PointToScreen(New Point(20, 20))
-                                       Process.Start("sh", String.Format("-c ""sleep 1; xdotool mousemove {0} {1} click 1; xdotool type --delay 50 Ann; xdotool mousemove {2} {3} click 1""", box.X, box.Y, ok.X, ok.Y))
-                                   End Sub)
+                     If f Is Forms.custInputForm AndAlso Forms.custInputForm.topLabel.Text <> "" Then
+                         f.Tag = "answered"
+                         Clicks(Forms.custInputForm.Printbut)
+                     ElseIf f Is Forms.utilform Then
+                         ' a user clicks the menu's Exit, then into a field, types Ann and clicks Ok Save
+                         f.Tag = "answered"
+                         Clicks(Forms.utilform.PExitbut, Forms.custInputForm.Contactbox, "Ann", Forms.custInputForm.okbut)
+                     End If
                      Return Nothing
                  End Function
-        ' a window left behind the list would never close: end it so the test fails rather than hangs
-        Threading.Tasks.Task.Delay(15000).ContinueWith(Sub(x) Run(Sub() If Forms.custInputForm.Visible Then Forms.custInputForm.DialogResult = DialogResult.Cancel))
+        ' a window left behind the list or the menu would never close: end both so the test fails rather than hangs
+        Threading.Tasks.Task.Delay(15000).ContinueWith(Sub(x) Run(Sub()
+                                                                   For Each w As Form In {Forms.utilform, Forms.custInputForm}
+                                                                       If w.Visible Then w.DialogResult = DialogResult.Cancel
+                                                                   Next
+                                                               End Sub))
         Run(Sub() Forms.custInputForm.topLabel.Text = "")
-        Press(Function() Forms.custForm.changebut)
+        Try
+            Press(Function() Forms.custForm.changebut)
+        Finally
+            wm.Kill()
+        End Try
+        Run(Sub() Forms.utilform.Tag = Nothing)
         Run(Sub() Forms.custInputForm.Tag = Nothing)
         Run(Sub() loadone("SNamedata.bw1", 0, 3, 10, custln))
         Assert.Equal("Alpha Bolts|Ann", Trim(custrec0.name0) & "|" & Trim(custrec0.contact0))
+    End Sub
+
+    ''' <summary>A user's real clicks on the controls and typing of the strings, in turn, from a second on.</summary>
+    Private Sub Clicks(ByVal ParamArray steps() As Object)
+        Dim script = "sleep 1"
+        For Each st In steps
+            If TypeOf st Is String Then
+                script &= "; xdotool type --delay 50 " & CStr(st)
+            Else
+                Dim pt = CType(st, Control).PointToScreen(New Point(8, 8))
+                script &= String.Format("; xdotool mousemove {0} {1} click 1; sleep 1", pt.X, pt.Y)
+            End If
+        Next
+        Process.Start("sh", "-c """ & script & """")
     End Sub
 
     <Fact>
