@@ -28,7 +28,7 @@ Partial Public Class utilform
             showCk.Checked = False
         End If
         ' Under Mono, SetTopLevel(True) shows a hidden form again, so Hide would not end ShowDialog.
-        ' TopMost: a window manager would otherwise open this modal menu behind the tool windows.
+        ' TopMost: under a window manager this modal menu opened behind the supplier window that called it.
         If Visible Then Me.SetTopLevel(True) : TopMost = True
         If inputPanel.Visible Then
             ' Selecting all lets new typing replace the previous value.
