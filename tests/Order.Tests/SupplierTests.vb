@@ -240,8 +240,6 @@ Public Class SupplierTests
         Finally
             wm.Kill()
         End Try
-        Run(Sub() Forms.utilform.Tag = Nothing)
-        Run(Sub() Forms.custInputForm.Tag = Nothing)
         Run(Sub() loadone("SNamedata.bw1", 0, 3, 10, custln))
         Assert.Equal("Alpha Bolts|Ann", Trim(custrec0.name0) & "|" & Trim(custrec0.contact0))
     End Sub
