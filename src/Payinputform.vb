@@ -542,7 +542,7 @@ Rewind:
                 saveone("SNamebank.bw1", 0, custrecnum, 14, 128)
             End If
         End If
-        If Trim(BSBBox.Text) <> "" Then
+        If Trim(BSBBox.Text) <> "" And custrecnum > 1 Then
             custbank0.BsbCard0 = Trim(BSBBox.Text) & " "
             saveone("SNamebank.bw1", 0, custrecnum, 14, 128)
         End If
@@ -638,7 +638,7 @@ quicksortch:
                 saveone("SNamebank.bw1", 0, custrecnum, 14, 128)
             End If
         End If
-        If Trim(BSBBox.Text) <> "" Then
+        If Trim(BSBBox.Text) <> "" And custrecnum > 1 Then
             custbank0.BsbCard0 = Trim(BSBBox.Text) & " "
             saveone("SNamebank.bw1", 0, custrecnum, 14, 128)
         End If
@@ -648,8 +648,7 @@ quicksortch:
         ' A year more than one away from the current year needs confirmation. MsgBox returns 6 for
         ' Yes, so any other answer sends focus back to the month.
         If Math.Abs(Val(YearBox.Text) - Microsoft.VisualBasic.DateAndTime.Year(Now)) > 1 Then
-            ' Critical + YesNo + Question add up to one combined style value.
-            H = MsgBox("IS THIS THE MONTH YOU WISH TO SAVE TO " & Format(Val(MonthBox.Text), "#00") & "-" & Format(Val(YearBox.Text), "#0000"), MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+            H = MsgBox("IS THIS THE MONTH YOU WISH TO SAVE TO " & Format(Val(MonthBox.Text), "#00") & "-" & Format(Val(YearBox.Text), "#0000"), MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             If H <> 6 Then MonthBox.Focus() : Exit Sub
         End If
         desbox.Enabled = True
@@ -785,7 +784,7 @@ quicksortch:
     Private Sub invyearbox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles invyearbox.Leave
         ' A blank or zero invoice year becomes the current year.
         If Val(invyearbox.Text) = 0 Then invyearbox.Text = Format(Microsoft.VisualBasic.DateAndTime.Year(Now), "#0000")
-        If Val(invyearbox.Text) > 1900 And Val(invyearbox.Text) < 32 Then invyearbox.Text = Format(Microsoft.VisualBasic.DateAndTime.Year(Now), "#0000")
+        If Val(invyearbox.Text) < 1900 Then invyearbox.Text = Format(Microsoft.VisualBasic.DateAndTime.Year(Now), "#0000")
         invyearbox.Text = Format(Val(invyearbox.Text), "#0000")
 
     End Sub
