@@ -79,12 +79,17 @@ Module Printing
                 End With
             Else '//outside of class PrintPageEventArgs 
                 Dim obj As New Control
+                Dim g As System.Drawing.Graphics = obj.CreateGraphics
                 With New PrintGraphicsWrapper(PrintArgs.Graphics)
-                    .Graphics.DrawString(rub, Fnt, Brush, (x + alinex) - obj.CreateGraphics.MeasureString(rub, Fnt).Width, y + aliney)
+                    .Graphics.DrawString(rub, Fnt, Brush, (x + alinex) - g.MeasureString(rub, Fnt).Width, y + aliney)
                 End With
+                g.Dispose()
+                obj.Dispose()
 
             End If
         End If
+        If Fnt IsNot Nothing Then Fnt.Dispose()
+        If Brush IsNot Nothing Then Brush.Dispose()
         Exit Sub
 RubFont:
         MsgBox("An error printing text happened, It may be a font is missing - " & PFontName)
@@ -101,6 +106,7 @@ RubFont:
         If ShadowOffset > 0 Then
             j0 = New System.Drawing.SolidBrush(System.Drawing.Color.Silver)
             PrintArgs.Graphics.FillRectangle(j0, x + ShadowOffset + alinex, y + ShadowOffset + aliney, width, height)
+            j0.Dispose()
         End If
 
         Select Case FillStyle
@@ -126,6 +132,8 @@ RubFont:
 
         P0 = New Pen(PForeColor, PDrawWidth)
         PrintArgs.Graphics.DrawRectangle(P0, x + alinex, y + aliney, width, height)
+        j0.Dispose()
+        P0.Dispose()
     End Sub
 #End Region
 #Region "//// Print Line ////////////////////////////////////////"
@@ -135,12 +143,14 @@ RubFont:
         P0.DashPattern = New Single() {10, 5}
         P0.DashStyle = DashStyle.Custom
         PrintArgs.Graphics.DrawLine(P0, x + alinex, y + aliney, x2 + alinex, y2 + aliney)
+        P0.Dispose()
     End Sub
 
     Sub PrintLine(ByRef PrintArgs As Object, ByVal x As Integer, ByVal y As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
         Dim P0 As Drawing.Pen
         P0 = New Pen(PForeColor, PDrawWidth)
         PrintArgs.Graphics.DrawLine(P0, x + alinex, y + aliney, x2 + alinex, y2 + aliney)
+        P0.Dispose()
     End Sub
 
 #End Region
@@ -149,13 +159,15 @@ RubFont:
         Dim style As System.Drawing.FontStyle
         If PFontBold = True Then style = Drawing.FontStyle.Bold
         If PFontItalic = True Then style = Drawing.FontStyle.Italic Or style
-        Dim Fnt As System.Drawing.Font = New System.Drawing.Font(PFontName, PFontSize, style)
-        If TypeOf PrintArgs Is System.Drawing.Printing.PrintPageEventArgs Then
-            Return PrintArgs.Graphics.MeasureString(rub, Fnt).Width
-        Else
-            Dim obj As New Control
-            Return obj.CreateGraphics.MeasureString(rub, Fnt).Width
-        End If
+        Using Fnt As System.Drawing.Font = New System.Drawing.Font(PFontName, PFontSize, style)
+            If TypeOf PrintArgs Is System.Drawing.Printing.PrintPageEventArgs Then
+                Return PrintArgs.Graphics.MeasureString(rub, Fnt).Width
+            Else
+                Using obj As New Control, g As System.Drawing.Graphics = obj.CreateGraphics
+                    Return g.MeasureString(rub, Fnt).Width
+                End Using
+            End If
+        End Using
 
     End Function
     Public Function TextLongprint(ByRef PrintArgs As Object, ByVal rub As String, ByVal ln As Integer, ByVal L As Integer, ByRef Top As Integer, ByVal lines As Integer, ByVal H As Integer, Optional ByVal restart As Integer = 0) As String
@@ -217,13 +229,15 @@ RubFont:
     End Function
 
     Function TextHeight(ByRef PrintArgs As Object, ByRef rub As String) As Single
-        Dim Fnt As System.Drawing.Font = New System.Drawing.Font(PFontName, PFontSize)
-        If TypeOf PrintArgs Is System.Drawing.Printing.PrintPageEventArgs Then
-            Return PrintArgs.Graphics.MeasureString(rub, Fnt).Height
-        Else
-            Dim obj As New Control
-            Return obj.CreateGraphics.MeasureString(rub, Fnt).Height
-        End If
+        Using Fnt As System.Drawing.Font = New System.Drawing.Font(PFontName, PFontSize)
+            If TypeOf PrintArgs Is System.Drawing.Printing.PrintPageEventArgs Then
+                Return PrintArgs.Graphics.MeasureString(rub, Fnt).Height
+            Else
+                Using obj As New Control, g As System.Drawing.Graphics = obj.CreateGraphics
+                    Return g.MeasureString(rub, Fnt).Height
+                End Using
+            End If
+        End Using
     End Function
     Sub centrePrint(ByRef e As Object, ByVal text As String, ByVal Lstart As Integer, ByVal Tdown As Integer, ByVal Lend As Integer, Optional ByVal redusesize As Integer = 0)
         Dim fonts As Integer
@@ -316,6 +330,8 @@ RubFont:
                 Copies = 0
             End If
             dlg.Document = Nothing
+            dlg.Dispose()
+            prn.Dispose()
         End If
 
         If Doc.DefaultPageSettings.PaperSize.Kind <> PaperKind Then
