@@ -186,7 +186,7 @@ printagain:
             BringToFront()
             If I = 0 Then Exit Sub
             ' The working directory is captured here and set back after the document is begun.
-            Dim StartDIR As String = CurDir() + "\"
+            Dim StartDIR As String = CurDir()
             Me.Cursor = Cursors.WaitCursor
             Dim x As RareFind.DigitalDocumentCreation.Graphics
             x = New RareFind.DigitalDocumentCreation.Graphics
@@ -202,13 +202,14 @@ printagain:
             If I = 5 Then x.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.XLS
             x.SilentMode = False
             x.ShowPropertiesDialog = True
-            ' This stays in effect for the rest of the routine. An error from Kill, for example
+            ' This covers only the clearing of old files. An error from Kill, for example
             ' when the folder is empty, does not stop the export.
             On Error Resume Next
             If MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & _
                       "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "Export") = Microsoft.VisualBasic.MsgBoxResult.Yes Then
                 Kill(NetPath & "documents\computer" & computer & "\" & "*.*")
             End If
+            On Error GoTo ExportERR
             x.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & "page.DOC"
             x.DOCProperties.Save.ViewCreatedFile = False
             x.DOCProperties.Save.OpenFolder = True
@@ -256,6 +257,10 @@ printagain:
             x.EndDoc()
         End If
         Me.Cursor = Cursors.Default
+        Exit Sub
+ExportERR:
+        Me.Cursor = Cursors.Default
+        MsgBox("Error in export " & Str$(Err.Number) & " " & Err.Description, MsgBoxStyle.Critical, "Export")
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         If Not sender.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72) ' Mono's printer page counts points, the layout 1/100 inch
@@ -393,6 +398,7 @@ printagain:
 PrintcustERR:
         ' J is reported to help locate where the error happened.
         MsgBox("line" & Str$(J) & " Error in document " & Str$(Err.Number) & Err.Description)
+        pageNum = 0
     End Sub
 #End Region
 End Class
