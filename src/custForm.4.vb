@@ -270,7 +270,11 @@ Repeat:
                 Beep()
                 Exit Sub
             End If
-            custlistindex = custlist.FocusedItem.Index
+            If custlist.FocusedItem Is Nothing Then
+                custlistindex = 0
+            Else
+                custlistindex = custlist.FocusedItem.Index
+            End If
             custlistnum = custlistindex + 1
             custrecnum = Val(custtemparay0(custlistnum).custnum0)
             If custrecnum = 0 Then
