@@ -20,12 +20,11 @@ Partial Public Class custForm
             ' Array assignment shares the reference, so findaray0 is custaray0 itself, not a copy.
             findaray0 = custaray0
         Else
-            M = custtempendi
+            M = custtempendi + 1
             ReDim findaray0(M)
-            ' Here findaray0 and custtemparay0 are the same array, so the loops below filter it in
-            ' place. This works because the write index custtempendi always stays below the read
-            ' index I.
-            findaray0 = custtemparay0
+            ' Here findaray0 is a copy of custtemparay0 moved up one place, so result 1 sits at
+            ' index 2 where the loops below start, and the loops rebuild custtemparay0 from it.
+            Array.Copy(custtemparay0, 1, findaray0, 2, custtempendi)
         End If
         If CUSTfindList = 0 Then
 
@@ -263,6 +262,7 @@ Chk9:
 
         If custlist.Items.Count < 1 Then Beep() : Exit Sub
 
+        If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         Timer1.Enabled = False
         custlistindex = custlist.FocusedItem.Index
         If custlist.FocusedItem.Selected = False Then

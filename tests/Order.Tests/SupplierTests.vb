@@ -128,11 +128,14 @@ Public Class SupplierTests
         Press(Function() Forms.custForm.findsavebut)
         Press(Function() Forms.custForm.findOkBut)
         Assert.Equal("Alpha Bolts,Ark Tubes", Rows())
-        ' find within the list found: letters only
+        ' find within the list found: letters only; the first one found stays
         Run(Sub()
                 Forms.custForm.findTextBox.Text = ""
-                Forms.custForm.findLetBox.Text = "z"
+                Forms.custForm.findLetBox.Text = "a"
             End Sub)
+        Press(Function() Forms.custForm.SubFindBut)
+        Assert.Equal("Alpha Bolts,Ark Tubes", Rows())
+        Run(Sub() Forms.custForm.findLetBox.Text = "z")
         Press(Function() Forms.custForm.SubFindBut)
         Assert.Equal("", Rows())
         ' letters and text over all suppliers
