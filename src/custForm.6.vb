@@ -256,6 +256,11 @@ Partial Public Class custForm
             Exit Sub
         End If
 
+        If custlist.FocusedItem Is Nothing Then
+            MsgBox("Record is not selected or More than one was selected", MsgBoxStyle.Exclamation, )
+            Exit Sub
+        End If
+
         custlistindex = custlist.FocusedItem.Index
         ' Exactly one item must be selected, and it must be the focused one.
         If custlist.Items(custlistindex).Selected = False Or custlist.SelectedIndices.Count > 1 Then
@@ -307,14 +312,14 @@ Partial Public Class custForm
 
         ' A blank list prefix, or one starting with a null character, counts as unset and falls
         ' back to the order prefix.
-        If Trim(CompSetup0.ordprelist0) = "" Or Asc(CompSetup0.ordprelist0) = 0 Then
+        If Trim(CompSetup0.ordprelist0) = "" OrElse Asc(CompSetup0.ordprelist0) = 0 Then
 
             CompSetup0.ordprelist0 = CompSetup0.ordprefix0
 
         End If
 
         ' When both prefixes are unset, both default to book "A".
-        If Trim(CompSetup0.ordprelist0) = "" Or Asc(CompSetup0.ordprelist0) = 0 Then
+        If Trim(CompSetup0.ordprelist0) = "" OrElse Asc(CompSetup0.ordprelist0) = 0 Then
 
             CompSetup0.ordprelist0 = "A"
             CompSetup0.ordprefix0 = "A"
@@ -339,6 +344,11 @@ Partial Public Class custForm
 
             Beep()
 
+            Exit Sub
+        End If
+
+        If custlist.FocusedItem Is Nothing Then
+            MsgBox("Record is not selected or More than one was selected", MsgBoxStyle.Exclamation, )
             Exit Sub
         End If
 
@@ -617,7 +627,13 @@ Partial Public Class custForm
 
         Cursor = Cursors.WaitCursor
 
+        Err.Clear()
+
         LOADpartFile(FILENAME & ".Pbf", partarayENDI, 416)
+
+        If Err.Number <> 0 Then
+            FILENAME = ""
+        End If
 
         Cursor = Cursors.Default
 
