@@ -272,6 +272,7 @@ Partial Public Class listForm
 
         Else
 
+            If printToT = 6 Then Rub = Format(0, "currency")
             If IvTopRec0.Stat0 = "N" Then hTmlString.TableAddInlineRow(New String() {hTmlString.HTMLSpecialFontString(C, "", 2, HTMLProducer.HTMLFontStyle.Strong), "Filled Amount =", hTmlString.HTMLSpecialFontString(Rub, "", 2, HTMLProducer.HTMLFontStyle.Strong)})
             If IvTopRec0.Stat0 = "R" Then hTmlString.TableAddInlineRow(New String() {hTmlString.HTMLSpecialFontString(C, "", 2, HTMLProducer.HTMLFontStyle.Strong), "Credited Amount =", hTmlString.HTMLSpecialFontString(Rub, "", 2, HTMLProducer.HTMLFontStyle.Strong)})
             If printToT = 6 Then Rub = Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0), "currency")
