@@ -471,7 +471,7 @@ Partial Public Class listForm
         If Listall.Items.Count = 0 Then MsgBox("No Items In List ", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Order list ") : Exit Sub
         If Listall.SelectedIndices.Count = 0 Then MsgBox("A Reccord Was Not Selected", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Order list ") : Exit Sub
         If Listall.SelectedIndices.Count > 1 Then MsgBox("More then one Order was Highlighted please reselect!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Order list ") : Exit Sub
-        listallindex = Listall.FocusedItem.Index
+        listallindex = Listall.SelectedIndices(0)
         listallnum = listallindex + 1
         Dim OldIvNumber As Integer = Val(IvAray0(listallnum).recordnum0)
         Dim OldPre As String = IvAray0(listallnum).IPre0

@@ -50,14 +50,18 @@ Public Class SlipTests
     Public Sub ListsCopyOfAFilledOrderIsAnOrder()
         NewDataFolder()
         StartProgram()
+        NewOrder("R", "")
         NewOrder("P", "")
         ListAllOrders("")
+        ' the filled order selected and the return focused, as a ctrl-click leaves them
         Run(Sub()
-                Forms.listForm.Listall.Items(0).Selected = True
-                Forms.listForm.Listall.Items(0).Focused = True
+                Dim filled = If(Trim(ordModule.IvAray0(1).recordnum0) = "2", 0, 1)
+                Forms.listForm.Listall.SelectedIndices.Clear()
+                Forms.listForm.Listall.Items(1 - filled).Focused = True
+                Forms.listForm.Listall.Items(filled).Selected = True
             End Sub)
         Click(Run(Function() Forms.listForm.copyIvBut))
-        Run(Sub() rwmod.loadOrder("A", 2))
+        Run(Sub() rwmod.loadOrder("A", 3))
         Assert.Equal("N", ordModule.IvTopRec0.Stat0)
     End Sub
 
