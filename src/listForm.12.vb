@@ -39,7 +39,7 @@ Partial Public Class listForm
         End If
 
         ' IvAray0 is 1-based, so list row 0 maps to IvAray0(1).
-        listallindex = Listall.FocusedItem.Index
+        listallindex = Listall.SelectedIndices(0)
         listallnum = listallindex + 1
 
         Dim ivnrec As Integer = CInt(Val(IvAray0(listallnum).recordnum0))

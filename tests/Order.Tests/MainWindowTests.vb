@@ -230,6 +230,22 @@ Public Class MainWindowTests
         Assert.Equal("* DELETED */P", OrderOnFile("A", 2))
         Assert.Equal("Alpha Bolts/N", OrderOnFile("A", 1))
         Assert.Equal("A", Pre)
+        ' the list's Delete takes the selected order, not another row a ctrl-click left focused
+        Click(Run(Function() Forms.ordform.listallbut))
+        Click(Run(Function() Forms.listForm.AllActBut))
+        Click(Run(Function() Forms.listForm.BookAllCk))
+        Click(Run(Function() Forms.listForm.OkTopBut))
+        Run(Sub()
+                Dim l = Forms.listForm.Listall
+                Dim a1 = Enumerable.Range(0, l.Items.Count).First(Function(r) IvAray0(r + 1).IPre0 = "A" AndAlso Val(IvAray0(r + 1).recordnum0) = 1)
+                l.SelectedIndices.Clear()
+                l.Items(If(a1 = 0, 1, 0)).Focused = True
+                l.Items(a1).Selected = True
+            End Sub)
+        Answer = Function(f) If(f.Text = "DELETE ORDER", DialogResult.Yes, DialogResult.No)
+        Click(Run(Function() Forms.listForm.delInvBut))
+        Assert.Equal("* DELETED */P", OrderOnFile("A", 1))
+        Assert.Equal("Zeta Pipes/N", OrderOnFile("B", 1))
     End Sub
 
     <Fact>
