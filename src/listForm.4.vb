@@ -123,8 +123,8 @@ Partial Public Class listForm
                 pageNum = 1
                 PrintDocument1.Print()
             Next start
-            ' copys is cleared after the conditions pages are printed.
-            copys = 0
+            ' copys keeps the count chosen for the conditions pages.
+            copys = pag
             start = 0
         End If
         If K = 6 Then
@@ -149,7 +149,7 @@ Partial Public Class listForm
             utilform.ShowDialog()
             Me.BringToFront()
 
-            If I = 0 Then Exit Sub
+            If I = 0 Then Me.Cursor = Cursors.Default : Exit Sub
             Me.Cursor = Cursors.WaitCursor
             pAratemp = CurDir() & "\"
             gr = New RareFind.DigitalDocumentCreation.Graphics
