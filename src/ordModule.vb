@@ -487,35 +487,44 @@ Module ordModule
         ' name and substitutes the white resource bitmap, so these bitmaps are never left Nothing
         ' by this branch.
         If System.IO.File.Exists(NetPath & Trim$(LTrim$(HEAD0(17).textdata0))) Then
-            LogoImage = New Bitmap(NetPath & RTrim(LTrim(HEAD0(17).textdata0)))
+            SetHeadImage(LogoImage, LoadHeadBitmap(NetPath & RTrim(LTrim(HEAD0(17).textdata0))))
         Else
             HEAD0(17).textdata0 = ""
-            LogoImage = New Bitmap(My.Resources.white)
+            SetHeadImage(LogoImage, New Bitmap(My.Resources.white))
         End If
         If System.IO.File.Exists(NetPath & Trim$(LTrim$(HEAD0(13).textdata0))) Then
-            payImage1 = New Bitmap(NetPath & RTrim(LTrim(HEAD0(13).textdata0)))
+            SetHeadImage(payImage1, LoadHeadBitmap(NetPath & RTrim(LTrim(HEAD0(13).textdata0))))
         Else
             HEAD0(13).textdata0 = ""
-            payImage1 = New Bitmap(My.Resources.white)
+            SetHeadImage(payImage1, New Bitmap(My.Resources.white))
         End If
         If System.IO.File.Exists(NetPath & Trim$(LTrim$(HEAD0(14).textdata0))) Then
-            payImage2 = New Bitmap(NetPath & RTrim(LTrim(HEAD0(14).textdata0)))
+            SetHeadImage(payImage2, LoadHeadBitmap(NetPath & RTrim(LTrim(HEAD0(14).textdata0))))
         Else
             HEAD0(14).textdata0 = ""
-            payImage2 = New Bitmap(My.Resources.white)
+            SetHeadImage(payImage2, New Bitmap(My.Resources.white))
         End If
         If System.IO.File.Exists(NetPath & Trim$(LTrim$(HEAD0(15).textdata0))) Then
-            payImage3 = New Bitmap(NetPath & RTrim(LTrim(HEAD0(15).textdata0)))
+            SetHeadImage(payImage3, LoadHeadBitmap(NetPath & RTrim(LTrim(HEAD0(15).textdata0))))
         Else
             HEAD0(15).textdata0 = ""
-            payImage3 = New Bitmap(My.Resources.white)
+            SetHeadImage(payImage3, New Bitmap(My.Resources.white))
         End If
         If System.IO.File.Exists(NetPath & Trim$(LTrim$(HEAD0(16).textdata0))) Then
-            payImage4 = New Bitmap(NetPath & RTrim(LTrim(HEAD0(16).textdata0)))
+            SetHeadImage(payImage4, LoadHeadBitmap(NetPath & RTrim(LTrim(HEAD0(16).textdata0))))
         Else
             HEAD0(16).textdata0 = ""
-            payImage4 = New Bitmap(My.Resources.white)
+            SetHeadImage(payImage4, New Bitmap(My.Resources.white))
         End If
+    End Sub
+    Private Function LoadHeadBitmap(ByVal path As String) As Bitmap
+        Using img As Image = Image.FromFile(path)
+            Return New Bitmap(img)
+        End Using
+    End Function
+    Private Sub SetHeadImage(ByRef target As Bitmap, ByVal newImage As Bitmap)
+        If target IsNot Nothing Then target.Dispose()
+        target = newImage
     End Sub
     Sub loaddate()
         ' Str puts a leading space before positive numbers, hence the LTrim and Mid(..., 2, 4).
@@ -560,13 +569,12 @@ Module ordModule
         If subPrice = 0 Or fullTaxamt = 0 Then
             Return 0
         Else
-            ' The ratio is rounded to 2 decimals and written into the module-level tax variable.
-            ' Example: 110 / 10 gives 11.00, so a subPrice of 55 gives 5.00. At 15% the ratio 115
-            ' / 15 rounds to 7.67, so a subPrice of 115 gives 14.99, not 15.00. If FullPrice is 0
-            ' while fullTaxamt is not, the ratio is 0 and the next division throws
-            ' DivideByZeroException.
-            tax = Val(Format(FullPrice / fullTaxamt, "0.00"))
-            Return Val(Format(subPrice / tax, "0.00"))
+            ' The share is subPrice * fullTaxamt / FullPrice, rounded to 2 decimals.
+            ' Example: with 110 and 10, a subPrice of 55 gives 5.00. At 15%, with 115 and 15, a
+            ' subPrice of 115 gives 15.00. If FullPrice is 0 while fullTaxamt is not, the
+            ' division throws DivideByZeroException.
+            Dim shareTax As Decimal = subPrice * fullTaxamt / FullPrice
+            Return Val(Format(shareTax, "0.00"))
         End If
     End Function
     ''' <summary>
@@ -686,13 +694,14 @@ Module ordModule
         Return textdata
     End Function
     Sub panborder(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs, ByVal redn As Integer, ByVal Greenn As Integer, ByVal Bluen As Integer)
-        Dim p As New System.Drawing.Pen(RGB(redn, Greenn, Bluen))
-        ' sender is late-bound, so it must be a control exposing DisplayRectangle.
-        Dim R As System.Drawing.Rectangle = sender.DisplayRectangle
-        ' DrawRectangle covers width + 1 by height + 1 pixels, so shrinking by 1 keeps the right
-        ' and bottom edges inside the control.
-        R.Height -= 1 : R.Width -= 1
-        e.Graphics.DrawRectangle(p, R)
+        Using p As New System.Drawing.Pen(RGB(redn, Greenn, Bluen))
+            ' sender is late-bound, so it must be a control exposing DisplayRectangle.
+            Dim R As System.Drawing.Rectangle = sender.DisplayRectangle
+            ' DrawRectangle covers width + 1 by height + 1 pixels, so shrinking by 1 keeps the right
+            ' and bottom edges inside the control.
+            R.Height -= 1 : R.Width -= 1
+            e.Graphics.DrawRectangle(p, R)
+        End Using
     End Sub
     Sub DialComPort(ByVal Portnum As String, ByVal BaudRate As String, ByVal number As String)
         On Error GoTo L0
@@ -723,7 +732,8 @@ Module ordModule
         port.WriteLine("ATH" & vbCrLf)
 ' The normal path falls through to this label as well, so the port is closed after hanging up.
 ' Errors raised after On Error GoTo also land here.
-L0:     port.Close()
+L0:     If Err.Number <> 0 Then MsgBox("Phone Dialing Failed" & vbLf & Err.Description, MsgBoxStyle.Critical)
+        port.Close()
     End Sub
     Sub loadhelp(ByVal helpfile As String)
         ' CurDir is the process working directory at the time of the call, which is not

@@ -74,9 +74,9 @@ Public Class DevicesTests
         Assert.Equal(3, Seen.Count)
         Assert.All(Seen, Sub(s) Assert.Contains("No Phone Dialing Setups found", s))
         Seen.Clear()
-        ' Set up but no COM1 in the working folder: the open fails quietly and the port is closed.
+        ' Set up but no COM1 in the working folder: the open fails, says so, and the port is closed.
         dial("5551234", "COM1", "9600")
-        Assert.Empty(Seen)
+        Assert.Contains("Phone Dialing Failed", Assert.Single(Seen))
     End Sub
 
     <Fact>
