@@ -8,9 +8,9 @@ Partial Public Class ordform
 
     Private Sub monBox_Leave(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles monBox.Leave
-        ' Only 1 to 31 is kept. Blank or non-numeric text reads as 0 through Val, so it also falls
+        ' Only 1 to 12 is kept. Blank or non-numeric text reads as 0 through Val, so it also falls
         ' back to datemonth0.
-        If Val(monBox.Text) < 1 Or Val(monBox.Text) > 31 Then monBox.Text = datemonth0
+        If Val(monBox.Text) < 1 Or Val(monBox.Text) > 12 Then monBox.Text = datemonth0
         ' Runs after the fallback too, so the box always ends up two digits, e.g. "7" becomes
         ' "07".
         monBox.Text = Format(Val(monBox.Text), "00")
