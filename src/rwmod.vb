@@ -57,6 +57,7 @@ skiprecord:
             ' failure message.
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -99,6 +100,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -139,6 +141,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -249,6 +252,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -361,6 +365,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -474,7 +479,7 @@ skiprecord:
                         tempname0.cost0 = Val(tempname0.buy0) + tot1
                     End If
                     ' Keeps the new buy and cost but leaves the four sell prices unchanged.
-                    If PricesDialog.DontRetailCk.Checked Then
+                    If PricesDialog.DontRetailCk.Checked Or lastcost = 0 Then
                         GoTo skippricechange
                     End If
                     Dim DP As String
@@ -557,6 +562,7 @@ skipstock:
             lockCnt += 1
             If lockCnt = 6 Then
                 If MsgBox(defFilename & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -747,6 +753,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -879,6 +886,7 @@ skipconvert:
             lockCnt += 1
             If lockCnt = 6 Then
                 If MsgBox("Book " & prefix & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1124,6 +1132,7 @@ skipconvert:
             lockCnt += 1
             If lockCnt = 6 Then
                 If MsgBox("Book " & prefix & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1243,6 +1252,7 @@ skipconvert:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox("Book " & prefix & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1322,6 +1332,7 @@ skipload:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1400,6 +1411,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1520,6 +1532,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1618,6 +1631,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1678,6 +1692,7 @@ skiprecord:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1749,6 +1764,7 @@ skipsave:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1859,6 +1875,7 @@ skiptoload:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
@@ -1945,6 +1962,7 @@ skiptoload:
             cnt += 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.OkCancel + MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else

@@ -205,4 +205,21 @@ Public Class OrderRulesTests
         Assert.Equal("10/0", Moved("N", 1, "PART9"))
         Assert.Contains(Seen, Function(s) s.Contains("Stock was not updated"))
     End Sub
+
+    <Fact>
+    Public Sub AdjustStockAndSales_RepricingAPartOfNoCostKeepsItsSellPrices()
+        Started()
+        Answer = Function(f) DialogResult.OK
+        Dim prices = Run(Function()
+                             partrec0 = New Partrec With {.recordNum0 = "1", .partnum0 = "PART1", .Stock0 = "0", .OnOrder0 = "0", .buy0 = "0", .cost0 = "0", .Retail0 = "5.00", .Trade0 = "4.00"}
+                             saveone("STOCK.Pbf", 0, 1, 1, partln)
+                             Dim line As New InvLine
+                             cleanInvline(line)
+                             line.FileName0 = "STOCK" : line.recordNum0 = "1" : line.partnum0 = "PART1" : line.Qty0 = "2" : line.TotQtyRecv0 = "2" : line.cost0 = "3.00"
+                             AdjustStockAndSales(line, "P", 0, 1, 1)
+                             loadone("STOCK.Pbf", 0, 1, 1, partln)
+                             Return Val(partrec0.buy0) & "/" & Trim(partrec0.Retail0) & "/" & Trim(partrec0.Trade0)
+                         End Function)
+        Assert.Equal("3/5.00/4.00", prices)
+    End Sub
 End Class
