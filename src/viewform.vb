@@ -60,7 +60,7 @@ Public Class viewform
         ' does not stop the export.
         On Error Resume Next
         If MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & _
-                "Press Yes to Clear Files", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Export") = vbYes Then
+                "Press Yes to Clear Files", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Export") = vbYes Then
             ' Deletes every file in this computer's export folder, not just earlier exports.
             Kill(NetPath & "documents\computer" & computer & "\*.*")
         End If
@@ -107,6 +107,7 @@ Public Class viewform
         ChDir(myPDFDoc)
         ' exportboxs is 1 only while the export loop draws pages. Preview pages reset it to 0.
         exportboxs = 1
+        Err.Clear()
         ' Loops until a page routine sets pageNum to 0, drawing one page through the wrapper per
         ' pass. A new page is opened only when more remain, so the EndPage after the loop closes
         ' the last one.
@@ -116,6 +117,7 @@ Public Class viewform
             If viewtype = 2 Then listForm.PrintsmallformData(wrapper)
             If viewtype = 3 Then listForm.PrintlongformData(wrapper)
             If viewtype = 7 Then listForm.PrintTotalspage(wrapper)
+            If Err.Number <> 0 Then Exit Do
             If pageNum > 0 Then RareXCEL.EndPage() : RareXCEL.BeginPage()
         Loop
         Me.Focus()
