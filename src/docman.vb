@@ -181,6 +181,7 @@ L0:
                 If MsgBox(openname & Err.Description & " - " &
                    Str(Err.Number), MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal,
                     "File locked") = MsgBoxResult.Retry Then
+                    k = 0
                     Resume
                 End If
             Else
@@ -253,6 +254,7 @@ L0:
                 If MsgBox(openname & Err.Description & " - " &
                    Str(Err.Number), MsgBoxStyle.RetryCancel Or MsgBoxStyle.SystemModal,
                     "File locked") = MsgBoxResult.Retry Then
+                    k = 0
                     Resume
                 End If
             Else
