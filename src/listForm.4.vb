@@ -166,7 +166,7 @@ Partial Public Class listForm
             ' Kill raises an error when no files match. This handler stays active for the rest of
             ' the routine, so later errors are skipped as well.
             On Error Resume Next
-            If MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Export") = MsgBoxResult.Yes Then
+            If MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Export") = MsgBoxResult.Yes Then
                 Kill(NetPath & "documents\computer" & computer & "\" & "*.*")
             End If
 

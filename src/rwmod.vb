@@ -111,7 +111,7 @@ skiprecord:
         FileClose(1)
         ' endi 0 tells the caller the save failed.
         endi = 0
-        MsgBox(" Record could not be saved " & openname & " " & Str(Err.Number) & " - " & Err.Description, CType(MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle))
+        MsgBox(" Record could not be saved " & openname & " " & Str(Err.Number) & " - " & Err.Description, CType(MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, MsgBoxStyle))
 
 
     End Sub
@@ -2010,7 +2010,7 @@ checknetfail:
             End
         End If
 
-        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCrLf & CurDir() & vbCrLf & "PLEASE Check Company Setups.", CType(MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, MsgBoxStyle))
+        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCrLf & CurDir() & vbCrLf & "PLEASE Check Company Setups.", CType(MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, MsgBoxStyle))
         NetPath = CurDir() & "\"
 
     End Sub

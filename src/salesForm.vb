@@ -667,7 +667,7 @@ searchagain:
             RareGraphicsExport.SilentMode = False
             RareGraphicsExport.ShowPropertiesDialog = True
             On Error Resume Next
-            If MsgBox("It is recommended to clear all old export files before doing a new Export" + vbCr + vbCr + "Press Yes to Clear Files", vbQuestion + vbCritical + vbYesNo, "Export") = vbYes Then
+            If MsgBox("It is recommended to clear all old export files before doing a new Export" + vbCr + vbCr + "Press Yes to Clear Files", vbQuestion + vbYesNo, "Export") = vbYes Then
                 ' Deletes every file in this computer's export folder.
                 Kill(NetPath + "documents\computer" & computer & "\*.*")
             End If
