@@ -226,6 +226,7 @@ Partial Public Class listForm
             ChDir(pAratemp)
             ' exportboxs is 1 only while the export pages are drawn.
             exportboxs = 1
+            Err.Clear()
 
             ' Each pass draws one page. The page routine sets pageNum to 0 after the last page.
             While pageNum <> 0
@@ -235,6 +236,7 @@ Partial Public Class listForm
                 If doctype = 3 Then PrintlongformData(pgraph)
                 If doctype = 4 Then printlist(pgraph)
                 If doctype = 7 Then PrintTotalspage(pgraph)
+                If Err.Number <> 0 Then Exit While
 
                 ' A new page is begun only when more remain, so no blank page follows. The final
                 ' EndPage closes the page in progress.
