@@ -205,12 +205,12 @@ Partial Public Class custForm
         custlist.Columns.Item(csort).Text = Mid(custlist.Columns.Item(csort).Text, 2, Len(custlist.Columns.Item(csort).Text) - 1)
         csort = e.Column
         custlist.Columns.Item(csort).Text = "*" & custlist.Columns.Item(csort).Text
-        custlistindex = custlist.FocusedItem.Index
+        custlistindex = If(custlist.FocusedItem Is Nothing, 0, custlist.FocusedItem.Index)
         If custlist.Items.Count < 1 Then
             Beep()
             Exit Sub
         End If
-        custlistindex = custlist.FocusedItem.Index
+        custlistindex = If(custlist.FocusedItem Is Nothing, 0, custlist.FocusedItem.Index)
         custlistnum = custlistindex + 1
         custrecnum = Val(custtemparay0(custlistnum).custnum0)
         ' A record number of 0 is treated as record 1 so the re-sort still has a row to select.
@@ -297,6 +297,7 @@ Partial Public Class custForm
             Beep()
             Exit Sub
         End If
+        If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         custlistindex = custlist.FocusedItem.Index
         ' The focused row must also be selected, and only one row may be selected, so the edit
         ' opens the supplier the user sees.

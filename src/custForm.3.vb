@@ -7,6 +7,7 @@ Partial Public Class custForm
     Private Sub deletebut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles deletebut.Click
         custlist.Select()
         If custlist.Items.Count < 1 Then Beep() : Exit Sub
+        If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         custlistindex = custlist.FocusedItem.Index
         ' The record number comes from the focused row, so the focused row must also be selected.
         ' Otherwise the highlighted supplier and the one acted on could differ.
@@ -87,6 +88,7 @@ Partial Public Class custForm
     Private Sub printBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles printBut.Click
         custlist.Select()
         If custlist.Items.Count < 1 Then Beep() : Exit Sub
+        If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         custlistindex = custlist.FocusedItem.Index
         If custlist.FocusedItem.Selected = False Then
             MsgBox("The Last Supplier Clicked was not Highlighted with Focus.  " & vbCr & _

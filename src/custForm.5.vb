@@ -230,6 +230,7 @@ Chk9:
 
         Timer1.Enabled = False
         custlist.Select()
+        If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         custlistindex = custlist.FocusedItem.Index
         If custlist.Items(custlistindex).Selected = False Or custlist.SelectedIndices.Count > 1 Then
             MsgBox("Record is not selected or More than one was selected", MsgBoxStyle.Exclamation) : Exit Sub
@@ -403,6 +404,7 @@ Chk9:
         'Return select to listfrom
         custlist.Select()
         If custlist.Items.Count < 1 Then Beep() : Exit Sub
+        If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         custlistindex = custlist.FocusedItem.Index
         If custlist.Items(custlistindex).Selected = False Or custlist.SelectedIndices.Count > 1 Then
             MsgBox("Record is not selected or More than one was selected", MsgBoxStyle.Exclamation) : Exit Sub
@@ -445,6 +447,7 @@ Chk9:
         custlist.Select()
         If custlist.Items.Count < 1 Then Beep() : Exit Sub
 
+        If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         custlistindex = custlist.FocusedItem.Index
         If custlist.FocusedItem.Selected = False Then
             MsgBox("The Last Supplier Clicked was not Highlighted with Focus." & Chr(13) &

@@ -479,7 +479,7 @@ L1:
             Exit Sub
         End If
 
-        Doclistnum = DocList.FocusedItem.Index
+        Doclistnum = DocList.SelectedIndices(0)
         DocArayNum = Doclistnum + 1
         DocRecNum = Val(Docman0(DocArayNum).recnum0)
 
@@ -517,7 +517,7 @@ L1:
             Exit Sub
         End If
 
-        Doclistnum = DocList.FocusedItem.Index
+        Doclistnum = DocList.SelectedIndices(0)
         DocArayNum = Doclistnum + 1
         DocRecNum = Val(Docman0(DocArayNum).recnum0)
 
@@ -564,7 +564,7 @@ L0:
             DocList.Columns(docsort).Text = "*" & DocList.Columns(docsort).Text
 
             ' Remembers the focused record so it stays selected after the re-sort.
-            Doclistnum = DocList.FocusedItem.Index
+            Doclistnum = If(DocList.FocusedItem Is Nothing, 0, DocList.FocusedItem.Index)
             DocArayNum = Doclistnum + 1
             DocRecNum = Val(Docman0(DocArayNum).recnum0)
 

@@ -160,7 +160,7 @@ Partial Public Class listForm
         Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text
 
         ' Save the focused document so resetlistall can select it again after sorting.
-        listallindex = Listall.FocusedItem.Index
+        listallindex = If(Listall.FocusedItem Is Nothing, 0, Listall.FocusedItem.Index)
         listallnum = listallindex + 1
 
         InvNumber = Val(IvAray0(listallnum).recordnum0)
@@ -334,7 +334,7 @@ RetryFind:
             sort = 1
             Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text
 
-            listallindex = Listall.FocusedItem.Index
+            listallindex = If(Listall.FocusedItem Is Nothing, 0, Listall.FocusedItem.Index)
             listallnum = listallindex + 1
 
             InvNumber = Val(IvAray0(listallnum).recordnum0)

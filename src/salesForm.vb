@@ -376,7 +376,7 @@ Partial Public Class salesForm
         saleslist.Columns(sort).Text = Mid(saleslist.Columns(sort).Text, 2, Len(saleslist.Columns(sort).Text) - 1)
         sort = e.Column
         saleslist.Columns(sort).Text = "*" + saleslist.Columns(sort).Text
-        Slistindex = saleslist.FocusedItem.Index
+        Slistindex = If(saleslist.FocusedItem Is Nothing, 0, saleslist.FocusedItem.Index)
         Slistnum = Slistindex + 1
         ' Remembers the focused record so resetlistall reselects it after sorting on the new
         ' column.
@@ -551,7 +551,7 @@ searchagain:
         If saleslist.Items.Count = 0 Then MsgBox("No Items In List ", MsgBoxStyle.Critical, "Can Not Show ") : Exit Sub
         If saleslist.SelectedIndices.Count = 0 Then MsgBox("A Reccord Was Not Selected", MsgBoxStyle.Critical, "Can Not Show ") : Exit Sub
         If saleslist.SelectedIndices.Count > 1 Then MsgBox("More then one Item was Highlighted please reselect!", MsgBoxStyle.Critical, "Can Not Show ") : Exit Sub
-        Slistindex = saleslist.FocusedItem.Index
+        Slistindex = saleslist.SelectedIndices(0)
         Slistnum = Slistindex + 1
         recnum = Val(temp0(Slistnum).bin0)
         ' Outside collate mode linkQty0 is the order number and spare0 its prefix, the same pair
