@@ -88,16 +88,16 @@ Partial Public Class custForm
 		If H > custendi Then
 			Loadcust("SNamedata.bw1", custendi, custln)
 		End If
-		loadone("AllSetup.fil", 0, 1, 6, 1024)
+		loadone("AllSetup.fil", 0, 1, 6, SUln)
 		' A blank field name is given a default and written back to AllSetup.fil, so the labels
 		' are never empty.
 		If Trim(AllSetup0.OrdCodeName0) = "" Then
 			AllSetup0.OrdCodeName0 = "     Code Field"
-			saveone("AllSetup.fil", 0, 1, 6, 1024)
+			saveone("AllSetup.fil", 0, 1, 6, SUln)
 		End If
 		If Trim(AllSetup0.OrdSpareName0) = "" Then
 			AllSetup0.OrdSpareName0 = "    Spare field"
-			saveone("AllSetup.fil", 0, 1, 6, 1024)
+			saveone("AllSetup.fil", 0, 1, 6, SUln)
 		End If
 		CodeLabel.Text = Trim(AllSetup0.OrdCodeName0)
 		spareLabel.Text = Trim(AllSetup0.OrdSpareName0)
@@ -302,11 +302,11 @@ Partial Public Class custForm
         ' The focused row must also be selected, and only one row may be selected, so the edit
         ' opens the supplier the user sees.
         If custlist.FocusedItem.Selected = False Then
-            MsgBox("The Last Supplier Clicked was not Highlighted with Focus.(Note click on text not blank spaces)" & Chr(13) & "Please Click and Highlight the Supplier Even if it looks ok.", 16, "Order list ")
+            MsgBox("The Last Supplier Clicked was not Highlighted with Focus.(Note click on text not blank spaces)" & Chr(13) & "Please Click and Highlight the Supplier Even if it looks ok.", MsgBoxStyle.Critical, "Order list ")
             Exit Sub
         End If
         If custlist.SelectedIndices.Count > 1 Then
-            MsgBox("More than one Supplier was selected", 48)
+            MsgBox("More than one Supplier was selected", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
         custlistnum = custlistindex + 1

@@ -645,11 +645,11 @@ quicksortch:
         If Val(daybox.Text) < 1 Or Val(daybox.Text) > 31 Then daybox.Text = Format(Microsoft.VisualBasic.DateAndTime.Day(Now), "#00")
         If Val(MonthBox.Text) < 1 Or Val(MonthBox.Text) > 12 Then MonthBox.Text = Format(Microsoft.VisualBasic.DateAndTime.Month(Now), "#00")
         If Val(YearBox.Text) < 1900 Then YearBox.Text = Format(Microsoft.VisualBasic.DateAndTime.Year(Now), "#0000")
-        ' A year more than one away from the current year needs confirmation. MsgBox returns 6 for
-        ' Yes, so any other answer sends focus back to the month.
+        ' A year more than one away from the current year needs confirmation. Any answer but Yes
+        ' sends focus back to the month.
         If Math.Abs(Val(YearBox.Text) - Microsoft.VisualBasic.DateAndTime.Year(Now)) > 1 Then
             H = MsgBox("IS THIS THE MONTH YOU WISH TO SAVE TO " & Format(Val(MonthBox.Text), "#00") & "-" & Format(Val(YearBox.Text), "#0000"), MsgBoxStyle.YesNo + MsgBoxStyle.Question)
-            If H <> 6 Then MonthBox.Focus() : Exit Sub
+            If H <> MsgBoxResult.Yes Then MonthBox.Focus() : Exit Sub
         End If
         desbox.Enabled = True
         desbox.Focus()

@@ -47,9 +47,9 @@ Partial Public Class custForm
         ' The sales tax number is saved only while its box is enabled.
         If STaxBox.Enabled = True Then
 
-            loadone("AllSetup.fil", 0, 1, 6, 1024)
+            loadone("AllSetup.fil", 0, 1, 6, SUln)
             AllSetup0.MySTaxNum0 = Trim(STaxBox.Text) & " "
-            saveone("AllSetup.fil", 0, 1, 6, 1024)
+            saveone("AllSetup.fil", 0, 1, 6, SUln)
 
         End If
 
@@ -629,7 +629,7 @@ Partial Public Class custForm
 
         Err.Clear()
 
-        LOADpartFile(FILENAME & ".Pbf", partarayENDI, 416)
+        LOADpartFile(FILENAME & ".Pbf", partarayENDI, partln)
 
         If Err.Number <> 0 Then
             FILENAME = ""

@@ -16,15 +16,15 @@ Notepanel.Width = 261
 Notepanel.Height = 238
 
 ' Blank field captions get a default, which is saved so the setup file keeps it.
-rwmod.loadone("AllSetup.fil", 0, 1, 6, 1024)
+rwmod.loadone("AllSetup.fil", 0, 1, 6, SUln)
 If (Trim(AllSetup0.OrdCodeName0) = "") Then
 AllSetup0.OrdCodeName0 = "Code"
-rwmod.saveone("AllSetup.fil", 0, 1, 6, 1024)
+rwmod.saveone("AllSetup.fil", 0, 1, 6, SUln)
 End If
 
 If (Trim(AllSetup0.OrdSpareName0) = "") Then
 AllSetup0.OrdSpareName0 = "Spare"
-rwmod.saveone("AllSetup.fil", 0, 1, 6, 1024)
+rwmod.saveone("AllSetup.fil", 0, 1, 6, SUln)
 End If
 Codelabel.Text = Trim(ordModule.AllSetup0.OrdCodeName0) & " "
 SpareLabel.Text = Trim(ordModule.AllSetup0.OrdSpareName0) & " "

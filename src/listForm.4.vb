@@ -140,8 +140,8 @@ Partial Public Class listForm
         If K = 3 Then
             If doctype = 4 Then
                 P = MsgBox("Do you wish to Export condensed", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "EXPORT ")
-                ' A Yes answer (6) sets P to 1, which gives the one-line-per-order condensed list.
-                If P = 6 Then P = 1 Else P = 0
+                ' A Yes answer sets P to 1, which gives the one-line-per-order condensed list.
+                If P = MsgBoxResult.Yes Then P = 1 Else P = 0
             End If
             I = 0
             utilform.formatPanel.Visible = True

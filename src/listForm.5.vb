@@ -383,7 +383,7 @@ Skip:
 
                     ivtit = Trim(ivlist0(J).FileName0)
 
-                    loadone(ivtit & ".Pbf", 0, Val(ivlist0(J).recordNum0), 1, 416)
+                    loadone(ivtit & ".Pbf", 0, Val(ivlist0(J).recordNum0), 1, partln)
                     Printing.PrintText(e, partrec0.partnum0, 550, toy, True)
 
                 End If

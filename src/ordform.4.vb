@@ -54,7 +54,7 @@ Partial Public Class ordform
         End If
         Me.Text = CurDir() & "\ Orders - " & bizName
 
-        rwmod.loadone("AllSetup.fil", 0, 1, 6, 1024)
+        rwmod.loadone("AllSetup.fil", 0, 1, 6, SUln)
         ' A blank serial, or one whose first character is a null, is treated as a trial copy.
         If Trim(Utilfile0.serialNum0) = "" Or Mid(Utilfile0.serialNum0, 1, 1) = Chr(0) Then
             Utilfile0.serialNum0 = "Trial"

@@ -166,7 +166,7 @@ Partial Public Class ordform
         SetSize = 1
         ' AllSetup.fil has no computer number in its name, so these values are shared. It is saved
         ' again at the end so the defaults filled in below are stored.
-        loadone("AllSetup.fil", SetFileNum, SetSize, 6, 1024)
+        loadone("AllSetup.fil", SetFileNum, SetSize, 6, SUln)
         ' The flag is inverted. Stored 0 ticks GstCk and locks the tax number box; savesetups
         ' writes the same inverted value.
         If Val(AllSetup0.TaxBeforMarkup0) = 0 Then
@@ -192,7 +192,7 @@ Partial Public Class ordform
         STaxBox.Text = Trim$(AllSetup0.MySTaxNum0)
         SetFileNum = 0
         SetSize = 1
-        saveone("AllSetup.fil", SetFileNum, SetSize, 6, 1024)
+        saveone("AllSetup.fil", SetFileNum, SetSize, 6, SUln)
     End Sub
     ''' <summary>
     ''' Writes this computer's file and also the shared OrdSetup.fil. The shared file is the
@@ -327,7 +327,7 @@ Partial Public Class ordform
         SetFileNum = 0
         SetSize = 1
         ' Reloaded before editing so fields this screen does not show keep their file values.
-        loadone("AllSetup.fil", SetFileNum, SetSize, 6, 1024)
+        loadone("AllSetup.fil", SetFileNum, SetSize, 6, SUln)
         ' The floor is also written back into the box, so the screen matches what is saved.
         If Val(TotInvBox.Text) < 100 Then TotInvBox.Text = "1000"
         AllSetup0.OrdPerBook0 = Trim$(TotInvBox.Text) & " "
@@ -347,7 +347,7 @@ Partial Public Class ordform
         End If
         SetFileNum = 0
         SetSize = 1
-        saveone("AllSetup.fil", SetFileNum, SetSize, 6, 1024)
+        saveone("AllSetup.fil", SetFileNum, SetSize, 6, SUln)
 
     End Sub
     Private Sub mainbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mainbut.Click

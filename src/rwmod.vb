@@ -409,7 +409,7 @@ skiprecord:
 
         ' Stock records are 416 long. The file stays open under LockReadWrite from FileGet to
         ' FilePut, so no other station can open it in between.
-        FileOpen(1, NetPath & defFilename, OpenMode.Random, , OpenShare.LockReadWrite, 416)
+        FileOpen(1, NetPath & defFilename, OpenMode.Random, , OpenShare.LockReadWrite, partln)
         Dim tempname0 As Partrec
         FileGet(1, tempname0, Val(invLinedata0.recordNum0))
         ' The stored record must still be this part. It matches on the part number, the link part
