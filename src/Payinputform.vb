@@ -160,10 +160,10 @@ Public Class Payinputform
     ''' opens the bank list. Any other field hides the list.
     ''' </summary>
     Private Sub namebox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles desbox.KeyDown, invbox.KeyDown, bankbox.KeyDown, invdaybox.KeyDown, namebox.KeyDown, amtbox.KeyDown, taxbox.KeyDown, MonthBox.KeyDown, YearBox.KeyDown, personbox.KeyDown, daybox.KeyDown, invyearbox.KeyDown, invmonthbox.KeyDown, BSBBox.KeyDown
-        If CType(sender, Object).name <> "bankbox" Then
+        If sender.name <> "bankbox" Then
             banklist.Visible = False
         End If
-        If CType(sender, Object).name = "bankbox" And e.KeyData = Keys.F12 Then
+        If sender.name = "bankbox" And e.KeyData = Keys.F12 Then
             e.SuppressKeyPress = True
             banklist.Focus()
         End If
@@ -424,10 +424,10 @@ Public Class Payinputform
     End Sub
     Private Sub desboxhelp_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles invbox.Enter, invyearbox.Enter, invdaybox.Enter, invmonthbox.Enter, daybox.Enter, MonthBox.Enter, YearBox.Enter, amtbox.Enter, taxbox.Enter, personbox.Enter, BSBBox.Enter
         banklist.Visible = False
-        helpbox.Text = CType(sender, Object).tag
+        helpbox.Text = sender.tag
     End Sub
     Private Sub desbox_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles desbox.MouseEnter, invyearbox.MouseEnter, invdaybox.MouseEnter, invmonthbox.MouseEnter, daybox.MouseEnter, MonthBox.MouseEnter, YearBox.MouseEnter, catnamelabel.MouseEnter, catnumlabel.MouseEnter, amtbox.MouseEnter, taxbox.MouseEnter, personbox.MouseEnter, BSBBox.MouseEnter, namebox.MouseEnter, desbox.MouseEnter, invbox.MouseEnter, bankbox.MouseEnter, Label17.MouseEnter, Label13.MouseEnter, Label14.MouseEnter, Label15.MouseEnter, Label12.MouseEnter, Label10.MouseEnter, Label8.MouseEnter, Label7.MouseEnter, Label19.MouseEnter, Label18.MouseEnter, Label20.MouseEnter, Label1.MouseEnter, banklabel.MouseEnter
-        helpbox.Text = CType(sender, Object).tag
+        helpbox.Text = sender.tag
     End Sub
 
     Private Sub bankbox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles bankbox.KeyUp
@@ -758,7 +758,7 @@ quicksortch:
     End Sub
 
     Private Sub exitinbut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles exitinbut.MouseEnter, catbut.MouseEnter, okbut.MouseEnter, Paybut.MouseEnter
-        helpbox.Text = CType(sender, Object).tag
+        helpbox.Text = sender.tag
     End Sub
 
     Private Sub catnumlabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles catnamelabel.Click, catnumlabel.Click
@@ -791,7 +791,7 @@ quicksortch:
 
     Private Sub okbut_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles okbut.Enter
         banklist.Visible = False
-        helpbox.Text = CType(sender, Object).tag
+        helpbox.Text = sender.tag
     End Sub
 
     Private Sub BSBBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles BSBBox.Leave
@@ -809,7 +809,7 @@ quicksortch:
 
     End Sub
     Private Sub exitinbut_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles exitinbut.Enter, catbut.Enter, Paybut.Enter, tmaxbut.Enter, texitbut.Enter, Tminbut.Enter, helpBut.Enter, tmaxbut.MouseEnter, texitbut.MouseEnter, Tminbut.MouseEnter, helpBut.MouseEnter
-        helpbox.Text = CType(sender, Object).tag
+        helpbox.Text = sender.tag
     End Sub
 
     Private Sub desbox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles desbox.Leave
