@@ -189,7 +189,7 @@ L0:
             End If
         End If
         ds = Nothing
-        If DirectCast(fs, IDisposable) IsNot Nothing Then
+        If fs IsNot Nothing Then
             fs.Close()
         End If
         FileClose(2)
