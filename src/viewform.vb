@@ -46,16 +46,16 @@ Public Class viewform
         If I = 0 Then Exit Sub
         myPDFDoc = CurDir() & "\"
         Cursor = Cursors.WaitCursor
-        Dim RareXCEL As New Graphics
-        Dim wrapper As New PrintGraphicsWrapper(RareXCEL)
-        RareXCEL.LicenseKey = "YOUR-LICENSE-KEY"
-        If I = 1 Then RareXCEL.SelectedFormat = DocumentFormats.PDF
-        If I = 2 Then RareXCEL.SelectedFormat = DocumentFormats.HTML
-        If I = 3 Then RareXCEL.SelectedFormat = DocumentFormats.DOC '(word)
-        If I = 4 Then RareXCEL.SelectedFormat = DocumentFormats.IMAGEFORMAT
-        If I = 5 Then RareXCEL.SelectedFormat = DocumentFormats.XLS
-        RareXCEL.SilentMode = False
-        RareXCEL.ShowPropertiesDialog = True
+        Dim exporter As New Graphics
+        Dim wrapper As New PrintGraphicsWrapper(exporter)
+        exporter.LicenseKey = "YOUR-LICENSE-KEY"
+        If I = 1 Then exporter.SelectedFormat = DocumentFormats.PDF
+        If I = 2 Then exporter.SelectedFormat = DocumentFormats.HTML
+        If I = 3 Then exporter.SelectedFormat = DocumentFormats.DOC '(word)
+        If I = 4 Then exporter.SelectedFormat = DocumentFormats.IMAGEFORMAT
+        If I = 5 Then exporter.SelectedFormat = DocumentFormats.XLS
+        exporter.SilentMode = False
+        exporter.ShowPropertiesDialog = True
         ' Errors are skipped from here to the end of the handler, so a Kill that matches no files
         ' does not stop the export.
         On Error Resume Next
@@ -64,31 +64,31 @@ Public Class viewform
             ' Deletes every file in this computer's export folder, not just earlier exports.
             Kill(NetPath & "documents\computer" & computer & "\*.*")
         End If
-        RareXCEL.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
-        RareXCEL.DOCProperties.Save.ViewCreatedFile = False
-        RareXCEL.DOCProperties.Save.OpenFolder = True
-        RareXCEL.DOCProperties.Save.CreateNewFolder = False
-        RareXCEL.HTMLProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.HTM"
-        RareXCEL.HTMLProperties.Save.ViewCreatedFile = False
-        RareXCEL.HTMLProperties.Save.OpenFolder = True
-        RareXCEL.HTMLProperties.Save.CreateNewFolder = False
-        RareXCEL.HTMLProperties.ImageFolder = NetPath & "documents\computer" & computer & "\"
-        RareXCEL.HTMLProperties.Pages.AllPagesInSingleFile = False
-        RareXCEL.HTMLProperties.Pages.PageEndLines = True
-        RareXCEL.HTMLProperties.StyleSheet.SaveStylesInCSSFile = False
-        RareXCEL.HTMLProperties.Navigator.ShowNavigator = False
-        RareXCEL.ImageProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.JPG"
-        RareXCEL.ImageProperties.Save.ViewCreatedFile = False
-        RareXCEL.ImageProperties.Save.OpenFolder = True
-        RareXCEL.ImageProperties.Save.CreateNewFolder = False
-        RareXCEL.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\Page.PDF"
-        RareXCEL.PDFProperties.Save.ViewCreatedFile = False
-        RareXCEL.PDFProperties.Save.OpenFolder = True
-        RareXCEL.PDFProperties.Save.CreateNewFolder = False
-        RareXCEL.ExcelProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.XLS"
-        RareXCEL.ExcelProperties.Save.ViewCreatedFile = False
-        RareXCEL.ExcelProperties.Save.OpenFolder = True
-        RareXCEL.ExcelProperties.Save.CreateNewFolder = False
+        exporter.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
+        exporter.DOCProperties.Save.ViewCreatedFile = False
+        exporter.DOCProperties.Save.OpenFolder = True
+        exporter.DOCProperties.Save.CreateNewFolder = False
+        exporter.HTMLProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.HTM"
+        exporter.HTMLProperties.Save.ViewCreatedFile = False
+        exporter.HTMLProperties.Save.OpenFolder = True
+        exporter.HTMLProperties.Save.CreateNewFolder = False
+        exporter.HTMLProperties.ImageFolder = NetPath & "documents\computer" & computer & "\"
+        exporter.HTMLProperties.Pages.AllPagesInSingleFile = False
+        exporter.HTMLProperties.Pages.PageEndLines = True
+        exporter.HTMLProperties.StyleSheet.SaveStylesInCSSFile = False
+        exporter.HTMLProperties.Navigator.ShowNavigator = False
+        exporter.ImageProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.JPG"
+        exporter.ImageProperties.Save.ViewCreatedFile = False
+        exporter.ImageProperties.Save.OpenFolder = True
+        exporter.ImageProperties.Save.CreateNewFolder = False
+        exporter.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\Page.PDF"
+        exporter.PDFProperties.Save.ViewCreatedFile = False
+        exporter.PDFProperties.Save.OpenFolder = True
+        exporter.PDFProperties.Save.CreateNewFolder = False
+        exporter.ExcelProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.XLS"
+        exporter.ExcelProperties.Save.ViewCreatedFile = False
+        exporter.ExcelProperties.Save.OpenFolder = True
+        exporter.ExcelProperties.Save.CreateNewFolder = False
         J = 0
         pageNum = 1
         temptot = 0
@@ -102,8 +102,8 @@ Public Class viewform
         ' gives 39.35 here and 37.8 on paper.
         alinex = Val(CompSetup0.LEFTaline0) * 3.935
         aliney = Val(CompSetup0.TOPaline0) * 3.935
-        RareXCEL.BeginDoc()
-        RareXCEL.BeginPage()
+        exporter.BeginDoc()
+        exporter.BeginPage()
         ChDir(myPDFDoc)
         ' exportboxs is 1 only while the export loop draws pages. Preview pages reset it to 0.
         exportboxs = 1
@@ -118,11 +118,11 @@ Public Class viewform
             If viewtype = 3 Then listForm.PrintlongformData(wrapper)
             If viewtype = 7 Then listForm.PrintTotalspage(wrapper)
             If Err.Number <> 0 Then Exit Do
-            If pageNum > 0 Then RareXCEL.EndPage() : RareXCEL.BeginPage()
+            If pageNum > 0 Then exporter.EndPage() : exporter.BeginPage()
         Loop
         Me.Focus()
-        RareXCEL.EndPage()
-        RareXCEL.EndDoc()
+        exporter.EndPage()
+        exporter.EndDoc()
         exportboxs = 0
         Cursor = Cursors.Default
     End Sub
