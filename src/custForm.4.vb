@@ -270,11 +270,7 @@ Repeat:
                 Beep()
                 Exit Sub
             End If
-            If custlist.FocusedItem Is Nothing Then
-                custlistindex = 0
-            Else
-                custlistindex = custlist.FocusedItem.Index
-            End If
+            custlistindex = If(custlist.FocusedItem Is Nothing, 0, custlist.FocusedItem.Index)
             custlistnum = custlistindex + 1
             custrecnum = Val(custtemparay0(custlistnum).custnum0)
             If custrecnum = 0 Then

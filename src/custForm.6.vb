@@ -627,11 +627,10 @@ Partial Public Class custForm
 
         Cursor = Cursors.WaitCursor
 
-        Err.Clear()
-
         LOADpartFile(FILENAME & ".Pbf", partarayENDI, partln)
 
-        If Err.Number <> 0 Then
+        ' LOADpartFile handles its own errors and leaves a count of 0 when the load failed.
+        If partarayENDI = 0 Then
             FILENAME = ""
         End If
 
