@@ -132,6 +132,7 @@ Public Class docmanform
         If endi = 0 Then
             FileClose(2)
             ReDim Docman0(50)
+            DocArrayEndi = 0
             Exit Sub
         End If
 
@@ -342,6 +343,10 @@ L1:
             FileCopy(newfile, Rub)
         Else
             FileCopy(newfile, Rub)
+        End If
+        If Err.Number <> 0 Then
+            MsgBox(newfile & " Document could not be copied " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
         End If
 
         DocArrayEndi = DocArrayEndi + 1

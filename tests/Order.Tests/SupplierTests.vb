@@ -266,6 +266,7 @@ Public Class SupplierTests
         Dim dir = StartWithSuppliers("Zeta Pipes", "Alpha Bolts")
         Dim plan = Path.Combine(Path.GetTempPath(), "plan" & Guid.NewGuid().ToString("N").Substring(0, 6) & ".txt")
         File.WriteAllText(plan, "price list")
+        Dim dragIn As Action(Of String) = Sub(f) Forms.docmanform.GetType().GetMethod("DocList_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.docmanform, {Nothing, New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {f}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
         Dim steps As New List(Of Action) From {
             Sub()
                 PressNow(Forms.docmanform.AddWebBut)
@@ -277,9 +278,14 @@ Public Class SupplierTests
                 PressNow(Forms.docmanform.OkNewWebBut)
             End Sub,
             Sub()
+                ' a folder dragged in can't be copied, so no link is saved for it
+                dragIn(Path.GetDirectoryName(plan))
+                PressNow(Forms.docmanform.docOKsave)
+                PressNow(Forms.docmanform.ExitNewDocBut)
+            End Sub,
+            Sub()
                 ' a file dragged in from outside the data folder
-                Dim drop As New DataObject(DataFormats.FileDrop, New String() {plan})
-                Forms.docmanform.GetType().GetMethod("DocList_DragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.docmanform, {Nothing, New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+                dragIn(plan)
                 Forms.docmanform.NewNoteBox.Text = "prices"
                 PressNow(Forms.docmanform.docOKsave)
             End Sub,
@@ -301,6 +307,7 @@ Public Class SupplierTests
         PickRow(1)
         Press(Function() Forms.custForm.DocBut)
         Assert.Contains(Seen, Function(m) m.Contains("Spaces"))
+        Assert.Contains(Seen, Function(m) m.Contains("could not be copied"))
         Dim docs = Run(Function() Forms.docmanform.Docman0.Take(3).Select(Function(d) Trim(d.docname0)).ToList())
         Assert.True(Run(Function() Forms.custForm.Enabled), "custForm disabled after docman")
         Assert.Contains("http://www.example.com", docs)
@@ -309,6 +316,16 @@ Public Class SupplierTests
         Assert.Equal("price list", File.ReadAllText(copy))
         Run(Sub() loadone("SNamedata.bw1", 0, 2, 10, custln))
         Assert.Equal("1", custrec0.doc0)
+        ' an order with no documents lists none after the supplier's two
+        Run(Sub()
+                DocManType = 1
+                Forms.docmanform.Show()
+            End Sub)
+        Assert.Equal(0, Run(Function() Forms.docmanform.DocList.VirtualListSize))
+        Run(Sub()
+                Forms.docmanform.Hide()
+                DocManType = 0
+            End Sub)
         ' delete both: the file goes with its link; then the supplier's flag goes off
         Dim del As Action = Sub()
                                 Forms.docmanform.DocList.Items(0).Focused = True
