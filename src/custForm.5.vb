@@ -432,8 +432,8 @@ Chk9:
         listForm.LoadingLabel.Visible = False
         ' Asc = 0 catches a value starting with a null character, which Trim$ leaves in place. The
         ' list prefix falls back to the order prefix, then both fall back to "A".
-        If Trim$(CompSetup0.ordprelist0) = "" Or Asc(CompSetup0.ordprelist0) = 0 Then CompSetup0.ordprelist0 = CompSetup0.ordprefix0
-        If Trim$(CompSetup0.ordprelist0) = "" Or Asc(CompSetup0.ordprelist0) = 0 Then CompSetup0.ordprelist0 = "A" : CompSetup0.ordprefix0 = "A"
+        If Trim$(CompSetup0.ordprelist0) = "" OrElse Asc(CompSetup0.ordprelist0) = 0 Then CompSetup0.ordprelist0 = CompSetup0.ordprefix0
+        If Trim$(CompSetup0.ordprelist0) = "" OrElse Asc(CompSetup0.ordprelist0) = 0 Then CompSetup0.ordprelist0 = "A" : CompSetup0.ordprefix0 = "A"
         listForm.bookBox.Text = CompSetup0.ordprelist0
         listForm.BookAllCk.Checked = False
         listForm.CurrentBkCk.Checked = False

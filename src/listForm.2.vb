@@ -13,11 +13,11 @@ Partial Public Class listForm
         Me.Text = CurDir() & "\ Orders - " & ordModule.bizName
         ' A prefix counts as unset when it is blank or starts with a null character. In that case
         ' the list book falls back to the order prefix.
-        If Trim(CompSetup0.ordprelist0) = "" Or Asc(CompSetup0.ordprelist0) = 0 Then
+        If Trim(CompSetup0.ordprelist0) = "" OrElse Asc(CompSetup0.ordprelist0) = 0 Then
             CompSetup0.ordprelist0 = CompSetup0.ordprefix0
         End If
         ' Both prefixes were unset, so both default to "A". The book box is then never left empty.
-        If Trim(CompSetup0.ordprelist0) = "" Or Asc(CompSetup0.ordprelist0) = 0 Then
+        If Trim(CompSetup0.ordprelist0) = "" OrElse Asc(CompSetup0.ordprelist0) = 0 Then
             CompSetup0.ordprelist0 = "A"
             CompSetup0.ordprefix0 = "A"
         End If

@@ -27,11 +27,11 @@ Partial Public Class ordform
         SetSize = 1
         loadone("OrdSetup" & computer & ".fil", SetFileNum, SetSize, 7, compsetupln)
         ' Reset Prefix next & current inv nos to prevent blanks and all A
-        If Trim$(CompSetup0.ordprelist0) = "" Or Asc(CompSetup0.ordprelist0) = 0 Then
+        If Trim$(CompSetup0.ordprelist0) = "" OrElse Asc(CompSetup0.ordprelist0) = 0 Then
             CompSetup0.ordprelist0 = CompSetup0.ordprefix0
         End If
         ' If the prefix was blank as well, both start at "A".
-        If Trim$(CompSetup0.ordprelist0) = "" Or Asc(CompSetup0.ordprelist0) = 0 Then
+        If Trim$(CompSetup0.ordprelist0) = "" OrElse Asc(CompSetup0.ordprelist0) = 0 Then
             CompSetup0.ordprelist0 = "A"
             CompSetup0.ordprefix0 = "A"
         End If
