@@ -33,6 +33,11 @@ Public Class SlipTests
         Click(Run(Function() Forms.ordform.totalBut))
         Click(Run(Function() Forms.ordform.totalBut))
         Assert.Equal(50, Run(Function() Forms.ordform.salesCombo.Items.Count))
+        ' and the orders list's, shown twice
+        Click(Run(Function() Forms.ordform.listallbut))
+        Run(Sub() Forms.listForm.Hide())
+        Click(Run(Function() Forms.ordform.listallbut))
+        Assert.Equal(50, Run(Function() Forms.listForm.salesCombo.Items.Count))
     End Sub
 
     <Fact>
